@@ -458,9 +458,491 @@ namespace AxQuareVik
             ocx.RigidBody_SetPosition(rigidBody, x, y, z);
         }
 
+        public virtual int Engine_Initiate()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Engine_Initiate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.Engine_Initiate();
+        }
+
+        public virtual void Engine_RemoveUnusedResources() 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Engine_RemoveUnusedResources", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.Engine_RemoveUnusedResources();
+        }
+
+        public virtual void Engine_SetAutomaticSwapChain(int automatic) 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Engine_SetAutomaticSwapChain", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.Engine_SetAutomaticSwapChain(automatic);
+        }
+
+        public virtual void Engine_SetCurrentDirectory_InSB() 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Engine_SetCurrentDirectory_InSB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.Engine_SetCurrentDirectory_InSB();
+        }
+
+        public virtual void Engine_UpdateSwapChain() 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Engine_UpdateSwapChain", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.Engine_UpdateSwapChain();
+        }
+
+        public virtual void Model_Delete(int model) 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Model_Delete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.Model_Delete(model);
+        }
+
+        public virtual void WriteToStringBuffer(int index, short newCharacter) 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("WriteToStringBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.WriteToStringBuffer(index, newCharacter);
+        }
+
+        public virtual short ReadFromStringBuffer(int index)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ReadFromStringBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.ReadFromStringBuffer(index);
+        }
+
+        public virtual int GetLengthOfStringBuffer()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetLengthOfStringBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetLengthOfStringBuffer();
+        }
+
+        public virtual void SetLengthOfStringBuffer(int newSize) 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetLengthOfStringBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.SetLengthOfStringBuffer(newSize);
+        }
+
+        public virtual float GetX1()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetX1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetX1();
+        }
+
+        public virtual float GetY1()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetY1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetY1();
+        }
+
+        public virtual float GetZ1()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetZ1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetZ1();
+        }
+
+        public virtual float GetW1()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetW1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetW1();
+        }
+
+        public virtual float GetX2()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetX2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetX2();
+        }
+
+        public virtual float GetY2()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetY2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetY2();
+        }
+
+        public virtual float GetZ2()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetZ2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetZ2();
+        }
+
+        public virtual float GetW2()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetW2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetW2();
+        }
+
+        public virtual float GetX3()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetX3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetX3();
+        }
+
+        public virtual float GetY3()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetY3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetY3();
+        }
+
+        public virtual float GetZ3()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetZ3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetZ3();
+        }
+
+        public virtual float GetW3()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetW3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetW3();
+        }
+
+        public virtual float GetX4()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetX4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetX4();
+        }
+
+        public virtual float GetY4()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetY4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetY4();
+        }
+
+        public virtual float GetZ4()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetZ4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetZ4();
+        }
+
+        public virtual float GetW4()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetW4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetW4();
+        }
+
+        protected override void CreateSink()
+        {
+            try
+            {
+                eventMulticaster = new AxMELROVELEventMulticaster(this);
+                cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(QuareVik._DDFPGEEvents));
+            }
+            catch (System.Exception)
+            {
+            }
+        }
+
+        protected override void DetachSink()
+        {
+            try
+            {
+                cookie.Disconnect();
+            }
+            catch (System.Exception)
+            {
+            }
+        }
+
+        protected override void AttachInterfaces()
+        {
+            try
+            {
+                ocx = (QuareVik._DDFPGE)GetOcx();
+            }
+            catch (System.Exception)
+            {
+            }
+        }
+
+        internal void RaiseOnClickEvent(object sender, System.EventArgs e)
+        {
+            if (ClickEvent != null)
+            {
+                ClickEvent(sender, e);
+            }
+        }
+
+        internal void RaiseOnDblClick(object sender, System.EventArgs e)
+        {
+            if (DblClick != null)
+            {
+                DblClick(sender, e);
+            }
+        }
+
+        internal void RaiseOnKeyDownEvent(object sender, _DDFPGEEvents_KeyDownEvent e)
+        {
+            if (KeyDownEvent != null)
+            {
+                KeyDownEvent(sender, e);
+            }
+        }
+
+        internal void RaiseOnKeyPressEvent(object sender, _DDFPGEEvents_KeyPressEvent e)
+        {
+            if (KeyPressEvent != null)
+            {
+                KeyPressEvent(sender, e);
+            }
+        }
+
+        internal void RaiseOnKeyUpEvent(object sender, _DDFPGEEvents_KeyUpEvent e)
+        {
+            if (KeyUpEvent != null)
+            {
+                KeyUpEvent(sender, e);
+            }
+        }
+
+        internal void RaiseOnMouseDownEvent(object sender, _DDFPGEEvents_MouseDownEvent e)
+        {
+            if (MouseDownEvent != null)
+            {
+                MouseDownEvent(sender, e);
+            }
+        }
+
+        internal void RaiseOnMouseMoveEvent(object sender, _DDFPGEEvents_MouseMoveEvent e)
+        {
+            if (MouseMoveEvent != null)
+            {
+                MouseMoveEvent(sender, e);
+            }
+        }
+
+        internal void RaiseOnMouseUpEvent(object sender, _DDFPGEEvents_MouseUpEvent e)
+        {
+            if (MouseUpEvent != null)
+            {
+                MouseUpEvent(sender, e);
+            }
+        }
+
         // Private fields
         private QuareVik._DDFPGE ocx;
         private AxMELROVELEventMulticaster eventMulticaster;
         private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
+    }
+
+    public delegate void _DDFPGEEvents_KeyDownEventHandler(object sender, _DDFPGEEvents_KeyDownEvent e);
+
+    public class _DDFPGEEvents_KeyDownEvent
+    {
+        public short keyCode;
+        public short shift;
+
+        public _DDFPGEEvents_KeyDownEvent(short keyCode, short shift)
+        {
+            this.keyCode = keyCode;
+            this.shift = shift;
+        }
+    }
+
+    public delegate void _DDFPGEEvents_KeyPressEventHandler(object sender, _DDFPGEEvents_KeyPressEvent e);
+
+    public class _DDFPGEEvents_KeyPressEvent
+    {
+        public short keyAscii;
+
+        public _DDFPGEEvents_KeyPressEvent(short keyAscii)
+        {
+            this.keyAscii = keyAscii;
+        }
+    }
+
+    public delegate void _DDFPGEEvents_KeyUpEventHandler(object sender, _DDFPGEEvents_KeyUpEvent e);
+
+    public class _DDFPGEEvents_KeyUpEvent
+    {
+        public short keyCode;
+        public short shift;
+
+        public _DDFPGEEvents_KeyUpEvent(short keyCode, short shift)
+        {
+            this.keyCode = keyCode;
+            this.shift = shift;
+        }
+    }
+
+    public delegate void _DDFPGEEvents_MouseDownEventHandler(object sender, _DDFPGEEvents_MouseDownEvent e);
+
+    public class _DDFPGEEvents_MouseDownEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+
+        public _DDFPGEEvents_MouseDownEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+
+    public delegate void _DDFPGEEvents_MouseMoveEventHandler(object sender, _DDFPGEEvents_MouseMoveEvent e);
+
+    public class _DDFPGEEvents_MouseMoveEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+
+        public _DDFPGEEvents_MouseMoveEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+
+    public delegate void _DDFPGEEvents_MouseUpEventHandler(object sender, _DDFPGEEvents_MouseUpEvent e);
+
+    public class _DDFPGEEvents_MouseUpEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+
+        public _DDFPGEEvents_MouseUpEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+
+    public class AxMELROVELEventMulticaster : QuareVik._DDFPGEEvents
+    {
+        private AxMELROVEL parent;
+
+        public AxMELROVELEventMulticaster(AxMELROVEL parent)
+        {
+            this.parent = parent;
+        }
+
+        public virtual void Click()
+        {
+            parent.RaiseOnClickEvent(parent, System.EventArgs.Empty);
+        }
+
+        public virtual void DblClick()
+        {
+            parent.RaiseOnDblClick(parent, System.EventArgs.Empty);
+        }
+
+        public virtual void KeyDown(ref short keyCode, short shift)
+        {
+            _DDFPGEEvents_KeyDownEvent keydownEvent = new _DDFPGEEvents_KeyDownEvent(keyCode, shift);
+            parent.RaiseOnKeyDownEvent(parent, keydownEvent);
+            keyCode = keydownEvent.keyCode;
+        }
+
+        public virtual void KeyPress(ref short keyAscii)
+        {
+            _DDFPGEEvents_KeyPressEvent keypressEvent = new _DDFPGEEvents_KeyPressEvent(keyAscii);
+            parent.RaiseOnKeyPressEvent(parent, keypressEvent);
+            keyAscii = keypressEvent.keyAscii;
+        }
+
+        public virtual void KeyUp(ref short keyCode, short shift)
+        {
+            _DDFPGEEvents_KeyUpEvent keyupEvent = new _DDFPGEEvents_KeyUpEvent(keyCode, shift);
+            parent.RaiseOnKeyUpEvent(parent, keyupEvent);
+            keyCode = keyupEvent.keyCode;
+        }
+
+        public virtual void MouseDown(short button, short shift, int x, int y)
+        {
+            parent.RaiseOnMouseDownEvent(parent, new _DDFPGEEvents_MouseDownEvent(button, shift, x, y));
+        }
+
+        public virtual void MouseMove(short button, short shift, int x, int y)
+        {
+            parent.RaiseOnMouseMoveEvent(parent, new _DDFPGEEvents_MouseMoveEvent(button, shift, x, y));
+        }
+
+        public virtual void MouseUp(short button, short shift, int x, int y)
+        {
+            parent.RaiseOnMouseUpEvent(parent, new _DDFPGEEvents_MouseUpEvent(button, shift, x, y));
+        }
     }
 }

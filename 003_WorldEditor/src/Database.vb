@@ -31,7 +31,7 @@ Class Database
     Private Tables As New List(Of Table)
     Private Properties As New List(Of NamedValue)
     ''' <summary>
-    ''' Names match case-insensitively. With Overwrite the old table is removed and a new empty one
+    ''' Names match case-insensitively. With DeleteExisting the old table is removed and a new empty one
     ''' is added at the end, so indexes of later tables drop by one. Any other action on an existing
     ''' name returns -1.
     ''' </summary>
@@ -39,9 +39,9 @@ Class Database
         Dim Index As Integer = GetTableIndex(NewName)
         If Index > -1 Then
             Select Case HandleExisting
-                Case ExistingAction.UseExisting
+                Case ExistingAction.ReturnExistingIndex
                     Return Index
-                Case ExistingAction.Overwrite
+                Case ExistingAction.DeleteExisting
                     Tables.RemoveAt(Index)
                     Tables.Add(New Table(NewName))
                     Return Tables.Count - 1
@@ -55,7 +55,7 @@ Class Database
     End Function
     ''' <summary>
     ''' A new column gets one InitialValue cell per existing row to keep the cell count equal to
-    ''' Rows. Overwrite moves the column to the end, which shifts later column indexes. An invalid
+    ''' Rows. DeleteExisting moves the column to the end, which shifts later column indexes. An invalid
     ''' TableIndex returns -1.
     ''' </summary>
     Friend Function AddColumn(ByVal TableIndex As Integer, ByRef NewName As String, ByRef InitialValue As String, ByVal HandleExisting As ExistingAction) As Integer
@@ -63,9 +63,9 @@ Class Database
         Dim Index As Integer = GetColumnIndex(TableIndex, NewName)
         If Index > -1 Then
             Select Case HandleExisting
-                Case ExistingAction.UseExisting
+                Case ExistingAction.ReturnExistingIndex
                     Return Index
-                Case ExistingAction.Overwrite
+                Case ExistingAction.DeleteExisting
                     Tables(TableIndex).Columns.RemoveAt(Index)
                     Tables(TableIndex).Columns.Add(New Column(NewName))
                     Index = Tables(TableIndex).Columns.Count - 1

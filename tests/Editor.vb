@@ -1,0 +1,80 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' The editor's main form, shown once as the program shows it, on a thread of its own that pumps
+''' its messages (and so its render timer); every step of a test runs on that thread.
+''' </summary>
+Friend Module Editor
+    Private MainForm As frmMain
+    Private ReadOnly Started As New Threading.ManualResetEvent(False)
+
+    Friend ReadOnly Property Main As frmMain
+        Get
+            SyncLock Started
+                If MainForm Is Nothing Then
+                    Dim UI As New Threading.Thread(Sub()
+                                                       MainForm = Global.WorldEditor.My.Forms.frmMain
+                                                       MainForm.Show()
+                                                       Started.Set()
+                                                       Application.Run()
+                                                   End Sub)
+                    UI.IsBackground = True
+                    UI.SetApartmentState(Threading.ApartmentState.STA)
+                    UI.Start()
+                    Started.WaitOne()
+                End If
+            End SyncLock
+            Return MainForm
+        End Get
+    End Property
+
+    Friend Sub Run(ByVal Steps As Action)
+        Dim Failure As Exception = Nothing
+        Main.Invoke(Sub()
+                        Try
+                            Steps()
+                        Catch ex As Exception
+                            Failure = ex
+                        End Try
+                    End Sub)
+        If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the steps, answers every message box they show with its default button, and returns
+    ''' the messages' texts.
+    ''' </summary>
+    Friend Function Messages(ByVal Steps As Action) As List(Of String)
+        Dim Texts As New List(Of String)
+        Run(Sub()
+                Using Answer As New Timer With {.Interval = 20}
+                    AddHandler Answer.Tick, Sub()
+                                                For Each Box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                    Dim Text As FieldInfo = Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                    If Text IsNot Nothing AndAlso Box.Visible Then
+                                                        Texts.Add(CStr(Text.GetValue(Box)))
+                                                        Box.Close()
+                                                    End If
+                                                Next
+                                            End Sub
+                    Answer.Start()
+                    Steps()
+                End Using
+            End Sub)
+        Return Texts
+    End Function
+
+    ''' <summary>
+    ''' Waits, with the editor's render loop running, until the condition holds on its thread.
+    ''' </summary>
+    Friend Function WaitFor(ByVal Condition As Func(Of Boolean)) As Boolean
+        Dim Held As Boolean
+        For Attempt As Integer = 1 To 200
+            Run(Sub() Held = Condition())
+            If Held Then Return True
+            Threading.Thread.Sleep(25)
+        Next
+        Return False
+    End Function
+End Module

@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Windows.Forms
 
 ''' <summary>
 ''' The editor's main form, shown once as the program shows it, on a thread of its own that pumps
@@ -77,4 +76,51 @@ Friend Module Editor
         Next
         Return False
     End Function
+
+    ''' <summary>
+    ''' A new world in a folder of its own with blank model files, as File > New makes it once its
+    ''' dialog is answered with the returned path.
+    ''' </summary>
+    Friend Function NewWorld(ByVal ParamArray ModelFiles() As String) As String
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(Folder)
+        For Each Model As String In ModelFiles
+            IO.File.WriteAllText(IO.Path.Combine(Folder, Model & ".dmf"), "")
+        Next
+        Dim FileName As String = IO.Path.Combine(Folder, "Test.world")
+        Run(Sub()
+                If World IsNot Nothing Then World.UnloadEngineContent()
+                World = New WorldClass(FileName, False)
+                SetWorldFileName(FileName)
+                World.Save()
+                Main.LargeUpdate()
+            End Sub)
+        Return FileName
+    End Function
+
+    Friend Sub SetWorldFileName(ByVal FileName As String)
+        GetType(frmMain).GetMethod("SetWorldFileName", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {FileName})
+    End Sub
+
+    ''' <summary>
+    ''' Raises the wrapper's mouse event (MouseDown, MouseMove or MouseUp) as the engine's control does.
+    ''' </summary>
+    Friend Sub Mouse(ByVal Kind As String, ByVal Button As Short, ByVal X As Integer, ByVal Y As Integer)
+        Dim Sink As Object = GetType(AxQuareVik.AxMELROVEL).GetField("eventMulticaster", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Main.DGE)
+        CallByName(Sink, Kind, CallType.Method, Button, CShort(0), X, Y)
+    End Sub
+
+    ''' <summary>
+    ''' Presses (keydown) or releases (keyup) a key on the tests' display.
+    ''' </summary>
+    Friend Sub Key(ByVal Action As String, ByVal Name As String)
+        Process.Start("xdotool", Action & " " & Name).WaitForExit()
+    End Sub
+
+    ''' <summary>
+    ''' Waits until the render loop has placed the 3D cursor for the last mouse position.
+    ''' </summary>
+    Friend Sub WaitForCursor()
+        Assert.True(WaitFor(Function() Not CursorNeedUpdate))
+    End Sub
 End Module

@@ -267,6 +267,10 @@ Friend Class frmMain
         Components_MouseMove(e)
     End Sub
 
+    Private Sub DGE_MouseUpEvent(ByVal sender As Object, ByVal e As AxQuareVik._DDFPGEEvents_MouseUpEvent) Handles DGE.MouseUpEvent
+        Components_MouseUp(e)
+    End Sub
+
     Private Sub frmMain_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
         Components_Scroll(e)
     End Sub
@@ -367,7 +371,7 @@ Friend Class frmMain
                     World.DeleteItem(I)
                 End If
             Next
-            NeedToRedraw = True
+            ItemUpdate()
         End If
     End Sub
 

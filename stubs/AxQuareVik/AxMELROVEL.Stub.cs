@@ -33,43 +33,41 @@ namespace AxQuareVik
             base.Dispose(disposing);
         }
 
-        // The control's own mouse events reach the sink as the engine fires them.
-        protected override void OnMouseDown(MouseEventArgs e)
+        // Mono's AxHost hands every window message to DefWndProc only; the engine's control fires
+        // its mouse events from its own mouse messages (a double click's second press is a press),
+        // as here: button 1 left, 2 right, 4 middle (those held, for a move); shift 1 Shift,
+        // 2 Ctrl, 4 Alt; x and y in pixels of the control.
+        protected override void WndProc(ref Message m)
         {
-            base.OnMouseDown(e);
-            if (eventMulticaster != null)
+            if (eventMulticaster != null && m.Msg >= 0x200 && m.Msg <= 0x209)
             {
-                eventMulticaster.MouseDown(EngineButton(e.Button), EngineShift(), e.X, e.Y);
+                int keys = m.WParam.ToInt32();
+                long position = m.LParam.ToInt64();
+                int x = (short)(position & 0xFFFF);
+                int y = (short)((position >> 16) & 0xFFFF);
+                short shift = (short)(((keys & 4) != 0 ? 1 : 0) | ((keys & 8) != 0 ? 2 : 0) | ((Control.ModifierKeys & Keys.Alt) != 0 ? 4 : 0));
+                short button = (short)(1 << ((m.Msg - 0x201) / 3));
+                switch (m.Msg)
+                {
+                    case 0x200:
+                        eventMulticaster.MouseMove((short)((keys & 1) | (keys & 2) | ((keys & 0x10) != 0 ? 4 : 0)), shift, x, y);
+                        break;
+                    case 0x201:
+                    case 0x203:
+                    case 0x204:
+                    case 0x206:
+                    case 0x207:
+                    case 0x209:
+                        eventMulticaster.MouseDown(button, shift, x, y);
+                        break;
+                    case 0x202:
+                    case 0x205:
+                    case 0x208:
+                        eventMulticaster.MouseUp(button, shift, x, y);
+                        break;
+                }
             }
-        }
-
-        protected override void OnMouseMove(MouseEventArgs e)
-        {
-            base.OnMouseMove(e);
-            if (eventMulticaster != null)
-            {
-                eventMulticaster.MouseMove(EngineButton(e.Button), EngineShift(), e.X, e.Y);
-            }
-        }
-
-        protected override void OnMouseUp(MouseEventArgs e)
-        {
-            base.OnMouseUp(e);
-            if (eventMulticaster != null)
-            {
-                eventMulticaster.MouseUp(EngineButton(e.Button), EngineShift(), e.X, e.Y);
-            }
-        }
-
-        private static short EngineButton(MouseButtons buttons)
-        {
-            return (short)(((buttons & MouseButtons.Left) != 0 ? 1 : 0) | ((buttons & MouseButtons.Right) != 0 ? 2 : 0) | ((buttons & MouseButtons.Middle) != 0 ? 4 : 0));
-        }
-
-        private static short EngineShift()
-        {
-            Keys keys = Control.ModifierKeys;
-            return (short)(((keys & Keys.Shift) != 0 ? 1 : 0) | ((keys & Keys.Control) != 0 ? 2 : 0) | ((keys & Keys.Alt) != 0 ? 4 : 0));
+            base.WndProc(ref m);
         }
     }
 }

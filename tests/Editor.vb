@@ -30,13 +30,14 @@ Friend Module Editor
 
     Friend Sub Run(ByVal Steps As Action)
         Dim Failure As Exception = Nothing
-        Main.Invoke(Sub()
-                        Try
-                            Steps()
-                        Catch ex As Exception
-                            Failure = ex
-                        End Try
-                    End Sub)
+        Dim Done As IAsyncResult = Main.BeginInvoke(Sub()
+                                                       Try
+                                                           Steps()
+                                                       Catch ex As Exception
+                                                           Failure = ex
+                                                       End Try
+                                                   End Sub)
+        If Not Done.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException("The editor's thread is held, by a message box or otherwise.")
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
@@ -108,6 +109,15 @@ Friend Module Editor
     Friend Sub Mouse(ByVal Kind As String, ByVal Button As Short, ByVal X As Integer, ByVal Y As Integer)
         Dim Sink As Object = GetType(AxQuareVik.AxMELROVEL).GetField("eventMulticaster", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Main.DGE)
         CallByName(Sink, Kind, CallType.Method, Button, CShort(0), X, Y)
+    End Sub
+
+    ''' <summary>
+    ''' Moves the mouse to the point, then presses and releases the button there.
+    ''' </summary>
+    Friend Sub Click(ByVal Button As Short, ByVal X As Integer, ByVal Y As Integer)
+        Mouse("MouseMove", 0, X, Y)
+        Mouse("MouseDown", Button, X, Y)
+        Mouse("MouseUp", Button, X, Y)
     End Sub
 
     ''' <summary>

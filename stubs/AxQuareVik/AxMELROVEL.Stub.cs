@@ -33,6 +33,17 @@ namespace AxQuareVik
             base.Dispose(disposing);
         }
 
+        // Mono's AxHost throws here; a key pressed in the control goes first to the form's shortcuts,
+        // as for any control.
+        public override bool PreProcessMessage(ref Message msg)
+        {
+            if (msg.Msg == 0x100 || msg.Msg == 0x104)
+            {
+                return ProcessCmdKey(ref msg, (Keys)msg.WParam.ToInt32() | Control.ModifierKeys);
+            }
+            return false;
+        }
+
         // Mono's AxHost hands every window message to DefWndProc only; the engine's control fires
         // its mouse events from its own mouse messages (a double click's second press is a press),
         // as here: button 1 left, 2 right, 4 middle (those held, for a move); shift 1 Shift,
@@ -58,6 +69,8 @@ namespace AxQuareVik
                     case 0x206:
                     case 0x207:
                     case 0x209:
+                        // A click gives the control the focus, as an ActiveX control in place takes it.
+                        Focus();
                         eventMulticaster.MouseDown(button, shift, x, y);
                         break;
                     case 0x202:
@@ -66,6 +79,11 @@ namespace AxQuareVik
                         eventMulticaster.MouseUp(button, shift, x, y);
                         break;
                 }
+            }
+            // The window's new place and size (WM_WINDOWPOSCHANGED) reach the control's bounds.
+            if (m.Msg == 0x47)
+            {
+                UpdateBounds();
             }
             base.WndProc(ref m);
         }

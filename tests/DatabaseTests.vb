@@ -56,4 +56,30 @@ Public Class DatabaseTests
         Assert.Equal("Tags", Loaded.GetTableName(1))
         Assert.Equal("Sam", Loaded.GetProperty("author", ""))
     End Sub
+
+    <Fact>
+    Public Sub AFileThatIsNotADatabaseLeavesTheContentAsItWas()
+        Dim FileName As String = IO.Path.GetTempFileName()
+        Dim DB As New Database
+        DB.AddTable("Models", ExistingAction.ReturnNegative)
+        IO.File.WriteAllBytes(FileName, Text.Encoding.ASCII.GetBytes("/Another format 1.0" & Chr(0)))
+        Assert.Equal({"Loading failed."}, Messages(Sub() Assert.False(DB.LoadFromFile(FileName))))
+        IO.File.WriteAllBytes(FileName, Text.Encoding.ASCII.GetBytes("*Alex Sample's database format 2.0" & Chr(0)))
+        Assert.Equal({"An unknown character encoding was detected while loading a database file.", "Loading failed."},
+                     Messages(Sub() Assert.False(DB.LoadFromFile(FileName))))
+        Assert.Equal("Models", DB.GetTableName(0))
+    End Sub
+
+    <Fact>
+    Public Sub AStringHoldingTheTerminatorIsSavedEmpty()
+        Dim FileName As String = IO.Path.GetTempFileName()
+        Dim DB As New Database
+        DB.SetProperty("Name", "Crate" & Chr(0) & "Barrel")
+        DB.SetProperty("Author", "Sam")
+        Assert.Single(Messages(Sub() Assert.True(DB.SaveToFile(FileName, False))))
+        Dim Loaded As New Database
+        Assert.True(Loaded.LoadFromFile(FileName))
+        Assert.Equal("", Loaded.GetProperty("Name", "none"))
+        Assert.Equal("Sam", Loaded.GetProperty("Author", "none"))
+    End Sub
 End Class

@@ -31,9 +31,9 @@ Class Database
     Private Tables As New List(Of Table)
     Private Properties As New List(Of NamedValue)
     ''' <summary>
-    ''' Names match case-insensitively. With DeleteExisting the old table is removed and a new empty one
-    ''' is added at the end, so indexes of later tables drop by one. Any other action on an existing
-    ''' name returns -1.
+    ''' Names match case-insensitively. With DeleteExisting the old table is removed and a new empty
+    ''' one is added at the end, so indexes of later tables drop by one. Any other action on an
+    ''' existing name returns -1.
     ''' </summary>
     Friend Function AddTable(ByRef NewName As String, ByVal HandleExisting As ExistingAction) As Integer
         Dim Index As Integer = GetTableIndex(NewName)
@@ -55,8 +55,8 @@ Class Database
     End Function
     ''' <summary>
     ''' A new column gets one InitialValue cell per existing row to keep the cell count equal to
-    ''' Rows. DeleteExisting moves the column to the end, which shifts later column indexes. An invalid
-    ''' TableIndex returns -1.
+    ''' Rows. DeleteExisting moves the column to the end, which shifts later column indexes. An
+    ''' invalid TableIndex returns -1.
     ''' </summary>
     Friend Function AddColumn(ByVal TableIndex As Integer, ByRef NewName As String, ByRef InitialValue As String, ByVal HandleExisting As ExistingAction) As Integer
         On Error GoTo Error_Handler

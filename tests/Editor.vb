@@ -128,6 +128,30 @@ Friend Module Editor
     End Sub
 
     ''' <summary>
+    ''' Holds the keys on the tests' display while the steps run, then releases them.
+    ''' </summary>
+    Friend Sub WhileHeld(ByVal Keys As String(), ByVal Steps As Action)
+        For Each Name As String In Keys
+            Key("keydown", Name)
+        Next
+        Try
+            Steps()
+        Finally
+            For Each Name As String In Keys.Reverse()
+                Key("keyup", Name)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Asks for a redraw and waits until the render loop has drawn, so the cameras are placed.
+    ''' </summary>
+    Friend Sub WaitForRedraw()
+        Run(Sub() NeedToRedraw = True)
+        Assert.True(WaitFor(Function() Not NeedToRedraw))
+    End Sub
+
+    ''' <summary>
     ''' Waits until the render loop has placed the 3D cursor for the last mouse position.
     ''' </summary>
     Friend Sub WaitForCursor()

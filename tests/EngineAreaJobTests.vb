@@ -41,9 +41,8 @@ Public Class EngineAreaJobTests
         Run(Sub()
                 Assert.Equal(Math.MakeVector3(0, 0, 0), World.Items.Single().Position)
                 PerspectiveCamera.Pos = Math.MakeVector3(0, 0, -5)
-                NeedToRedraw = True
             End Sub)
-        Assert.True(WaitFor(Function() Not NeedToRedraw))
+        WaitForRedraw()
         Run(Sub() Mouse("MouseMove", 0, P.X, P.Y))
         WaitForCursor()
         Run(Sub()
@@ -92,9 +91,8 @@ Public Class EngineAreaJobTests
                 World.AddItem(0, False, False, Math.MakeVector3(2, 0, 0), EngineShell.MakeAxisSystem_Polar(0, 0))
                 World.AddItem(0, True, False, Math.MakeVector3(-2, 0, 0), EngineShell.MakeAxisSystem_Polar(0, 0))
                 PerspectiveCamera.Pos = Math.MakeVector3(0, 0, -5)
-                NeedToRedraw = True
             End Sub)
-        Assert.True(WaitFor(Function() Not NeedToRedraw))
+        WaitForRedraw()
         HoverAt(0)
         Run(Sub()
                 Assert.Equal(0, HoverItem)
@@ -103,20 +101,10 @@ Public Class EngineAreaJobTests
                 Assert.Equal({True, False, False}, World.Items.Select(Function(I) I.GetSelected()))
             End Sub)
         HoverAt(2)
-        Key("keydown", "Control_L")
-        Try
-            Run(Sub() Click(1, PixelOf(2).X, PixelOf(2).Y))
-        Finally
-            Key("keyup", "Control_L")
-        End Try
+        WhileHeld({"Control_L"}, Sub() Run(Sub() Click(1, PixelOf(2).X, PixelOf(2).Y)))
         Run(Sub() Assert.Equal({True, True, False}, World.Items.Select(Function(I) I.GetSelected())))
         HoverAt(0)
-        Key("keydown", "Alt_L")
-        Try
-            Run(Sub() Click(1, PixelOf(0).X, PixelOf(0).Y))
-        Finally
-            Key("keyup", "Alt_L")
-        End Try
+        WhileHeld({"Alt_L"}, Sub() Run(Sub() Click(1, PixelOf(0).X, PixelOf(0).Y)))
         Run(Sub() Assert.Equal({False, True, False}, World.Items.Select(Function(I) I.GetSelected())))
         HoverAt(-2)
         Run(Sub()
@@ -172,22 +160,12 @@ Public Class EngineAreaJobTests
     <Fact>
     Public Sub FlyingTheCameraWithHeldKeys()
         OpenWorldInPerspective()
-        Key("keydown", "Up")
-        Try
-            Assert.True(WaitFor(Function() PerspectiveCamera.Pos.Z > 0.2))
-        Finally
-            Key("keyup", "Up")
-        End Try
+        WhileHeld({"Up"}, Sub() Assert.True(WaitFor(Function() PerspectiveCamera.Pos.Z > 0.2)))
         Dim Held As Single
-        Key("keydown", "Control_L")
-        Key("keydown", "Up")
-        Try
-            Run(Sub() Held = PerspectiveCamera.Pos.Z)
-            Threading.Thread.Sleep(300)
-            Run(Sub() Assert.Equal(Held, PerspectiveCamera.Pos.Z))
-        Finally
-            Key("keyup", "Up")
-            Key("keyup", "Control_L")
-        End Try
+        WhileHeld({"Control_L", "Up"}, Sub()
+                                           Run(Sub() Held = PerspectiveCamera.Pos.Z)
+                                           Threading.Thread.Sleep(300)
+                                           Run(Sub() Assert.Equal(Held, PerspectiveCamera.Pos.Z))
+                                       End Sub)
     End Sub
 End Class

@@ -19,9 +19,8 @@ Public Class EngineShellTests
         NewWorld()
         Run(Sub()
                 Main.ResetCamerasToolStripMenuItem.PerformClick()
-                NeedToRedraw = True
             End Sub)
-        Assert.True(WaitFor(Function() Not NeedToRedraw))
+        WaitForRedraw()
         Run(Sub()
                 Dim Centre As Math.Line3 = GetLineFromMousePosition(PerspectiveCamera.CameraRef, 200, 100, 100, 50, 0.1, 80)
                 Assert.Equal(Math.MakeVector3(0, 0, 0.1), Centre.StartPoint)

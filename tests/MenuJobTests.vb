@@ -242,9 +242,8 @@ Public Class MenuJobTests
         Run(Sub()
                 Main.ResetCamerasToolStripMenuItem.PerformClick()
                 PerspectiveCamera.Longitude = CSng(System.Math.PI / 2)
-                NeedToRedraw = True
             End Sub)
-        Assert.True(WaitFor(Function() Not NeedToRedraw))
+        WaitForRedraw()
         Run(Sub()
                 Main.DirectSunAsCameraToolStripMenuItem.PerformClick()
                 Assert.Equal(1.0!, LightSource_Sun_Dir.X, 4)

@@ -6,9 +6,8 @@ Public Class StartTests
                 Assert.True(Main.Model_Cursor > 0 AndAlso Main.Model_Cursor <> Model_NotFound)
                 Assert.Equal(32L, Toolbar_Height)
                 Assert.True(Main.tmrRender.Enabled)
-                NeedToRedraw = True
             End Sub)
-        Assert.True(WaitFor(Function() Not NeedToRedraw))
+        WaitForRedraw()
     End Sub
 
     <Fact>

@@ -275,7 +275,7 @@ Friend Class frmMain
         Components_Scroll(e)
     End Sub
 
-    Private Sub frmMain_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmMain_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize, DGE.Resize
         UpdateLayout()
     End Sub
 

@@ -160,7 +160,13 @@ Public Class EngineAreaJobTests
     <Fact>
     Public Sub FlyingTheCameraWithHeldKeys()
         OpenWorldInPerspective()
-        WhileHeld({"Up"}, Sub() Assert.True(WaitFor(Function() PerspectiveCamera.Pos.Z > 0.2)))
+        Dim P As Point
+        Run(Sub()
+                Click(1, 16, 16)
+                P = Main.DGE.PointToScreen(Centre(LowerRightSurface))
+            End Sub)
+        Process.Start("xdotool", "mousemove " & P.X & " " & P.Y & " click 1").WaitForExit()
+        WhileHeld({"s"}, Sub() Assert.True(WaitFor(Function() PerspectiveCamera.Pos.Z < -0.2)))
         Dim Held As Single
         WhileHeld({"Control_L", "Up"}, Sub()
                                            Run(Sub() Held = PerspectiveCamera.Pos.Z)

@@ -44,6 +44,18 @@ namespace AxQuareVik
             return false;
         }
 
+        // Mono's AxHost throws from these two as well: a control in place takes every character,
+        // and the engine's control has no mnemonics.
+        protected override bool IsInputChar(char charCode)
+        {
+            return true;
+        }
+
+        protected override bool ProcessMnemonic(char charCode)
+        {
+            return false;
+        }
+
         // Mono's AxHost hands every window message to DefWndProc only; the engine's control fires
         // its mouse events from its own mouse messages (a double click's second press is a press),
         // as here: button 1 left, 2 right, 4 middle (those held, for a move); shift 1 Shift,

@@ -2,6 +2,7 @@ Public Class ConversionTests
     <Fact>
     Public Sub TextToNumbers()
         Assert.Equal(-8274.26403, StringFunctions.StringToDouble("-8274.264030"), 9)
+        Assert.Equal(0.1234567891, StringFunctions.StringToDouble("0.1234567891"), 12)
         Assert.Equal(-5.0, StringFunctions.StringToDouble("5-"))
         Assert.Equal(1.23, StringFunctions.StringToDouble("1,2.3"), 9)
         Assert.Equal(-123, StringFunctions.StringToInteger("-123.45"))
@@ -13,6 +14,7 @@ Public Class ConversionTests
         Assert.Equal("-432.75", StringFunctions.DoubleToString(-432.75036, 3))
         Assert.Equal("120", StringFunctions.DoubleToString(120.0, 12))
         Assert.Equal("0.12", StringFunctions.DoubleToString(0.125, 2))
+        Assert.Equal("0.57", StringFunctions.DoubleToString(0.57, 2))
         Assert.Equal("-12345", StringFunctions.IntegerToString(-12345))
     End Sub
 

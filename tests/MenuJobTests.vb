@@ -34,6 +34,7 @@ Public Class MenuJobTests
                 World.AddModel("Crate")
                 World.AddModel("Barrel")
                 AddItems(0, 1, 1)
+                World.Items(0).Tags.Add(New WorldClass.Tag("Name", "Κύβος"))
                 World.Save()
             End Sub)
         IO.File.Delete(IO.Path.Combine(IO.Path.GetDirectoryName(FileName), "Barrel.dmf"))
@@ -46,12 +47,17 @@ Public Class MenuJobTests
                 Assert.Equal({"Crate", "Barrel"}, Main.lstModels.Items.Cast(Of Object).Select(Function(M) M.ToString()))
                 Assert.Equal({"Crate", "Barrel", "Barrel"}, Main.lstItems.Items.Cast(Of String))
                 Assert.Equal(Model_NotFound, World.Models(1).ModelRef)
+                Assert.Equal("Κύβος", World.Items(0).Tags.Single().Value)
                 Assert.Equal({"Barrel"}, Global.WorldEditor.My.Forms.frmLoadModels.lstMissingModels.Items.Cast(Of Object).Select(Function(M) M.ToString()))
             End Sub)
 
         Dim NotAWorld As String = IO.Path.Combine(IO.Path.GetDirectoryName(FileName), "Crate.dmf")
         IO.File.WriteAllText(NotAWorld, "/")
         Assert.Contains("Loading failed.", Messages(Sub() World = New WorldClass(NotAWorld, True)))
+        ' Cut short inside the first table's name.
+        IO.File.WriteAllBytes(NotAWorld, IO.File.ReadAllBytes(FileName).Take(40).ToArray())
+        Assert.Equal({"Loading failed."}, Messages(Sub() World = New WorldClass(NotAWorld, True)))
+        Run(Sub() Assert.Equal(3, New WorldClass(FileName, True).Items.Count))
     End Sub
 
     <Fact>

@@ -128,7 +128,7 @@ Module LayoutManager
             CurWidth = Rect_GetWidth(Rect)
             If CurWidth > MaxWidth Then
                 Rect.Left = Rect.Left + (CurWidth - MaxWidth) / 2
-                Rect.Right = Rect.Right - (CurWidth - MaxWidth) / 2
+                Rect.Right = Rect.Left + MaxWidth
             End If
         End If
 
@@ -137,7 +137,7 @@ Module LayoutManager
             CurHeight = Rect_GetHeight(Rect)
             If CurHeight > MaxHeight Then
                 Rect.Top = Rect.Top + (CurHeight - MaxHeight) / 2
-                Rect.Bottom = Rect.Bottom - (CurHeight - MaxHeight) / 2
+                Rect.Bottom = Rect.Top + MaxHeight
             End If
         End If
     End Sub

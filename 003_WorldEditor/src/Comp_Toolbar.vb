@@ -62,10 +62,10 @@ Class Comp_Toolbar : Inherits Comp_Abstract
         Return -1
     End Function
     Friend Overrides Sub Event_MouseDown(ByVal e As AxQuareVik._DDFPGEEvents_MouseDownEvent)
-        ' A click outside every button sets ToolIndex to -1, which removes the highlight but
-        ' leaves the current Tool unchanged.
-        ToolIndex = GetButtonIndexFromPoint(e.x, e.y)
-        If ToolIndex > -1 Then
+        ' A click outside every button leaves the current Tool and its highlight unchanged.
+        Dim ButtonIndex As Integer = GetButtonIndexFromPoint(e.x, e.y)
+        If ButtonIndex > -1 Then
+            ToolIndex = ButtonIndex
             [Tool] = ToolButtons(ToolIndex).Action
         End If
     End Sub

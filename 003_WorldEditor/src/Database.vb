@@ -306,7 +306,8 @@ Error_Handler:
                 Kill(FileName)
             End If
             ' File number 1 is fixed, and PutString and GetString always use it. It must be free
-            ' while saving or loading.
+            ' while saving or loading, so an error while writing closes it before it is handed on.
+            On Error GoTo Save_Failed
             FileOpen(1, FileName, OpenMode.Binary)
             PutString("Alex Sample's database format 2.0")
             Dim Tables As Integer = Me.Tables.Count
@@ -338,10 +339,15 @@ Error_Handler:
             Result = True
         End If
         Return Result
+Save_Failed:
+        FileClose(1)
+        Throw Err.GetException()
     End Function
     Friend Function LoadFromFile(ByRef FileName As String) As Boolean
         Dim Result As Boolean = False
         FileOpen(1, FileName, OpenMode.Binary)
+        ' A read error closes the file and fails the load.
+        On Error GoTo Load_Failed
         ' A wrong header leaves the current tables and properties untouched.
         If GetString() <> "Alex Sample's database format 2.0" Then
             FileClose(1)
@@ -383,6 +389,10 @@ Error_Handler:
             Result = True
         End If
         Return Result
+Load_Failed:
+        FileClose(1)
+        MsgBox("Loading failed.", MsgBoxStyle.Exclamation, "Error!")
+        Return False
     End Function
     ''' <summary>
     ''' Integers are stored as text strings. Val on the way back turns non-numeric text into 0.
@@ -450,7 +460,7 @@ Error_Handler:
                 Dim I As Integer
                 Dim C As Integer
                 For I = 1 To Len(TheText)
-                    C = Asc(Mid(TheText, I, 1))
+                    C = AscW(Mid(TheText, I, 1))
                     If C = 0 Then
                         C = Asc("?")
                     End If
@@ -463,8 +473,8 @@ Error_Handler:
         End If
     End Sub
     ''' <summary>
-    ''' Any read error, such as reading past the end of the file, returns "" instead of raising. An
-    ''' unknown marker byte also returns "", after a message.
+    ''' Any read error, such as reading past the end of the file, is raised again for the caller. An
+    ''' unknown marker byte returns "", after a message.
     ''' </summary>
     Private Function GetString() As String
         On Error GoTo Error_Handler
@@ -488,7 +498,7 @@ Error_Handler:
                     If C = Terminator Then
                         Return Result
                     Else
-                        Result &= Chr(C)
+                        Result &= ChrW(C)
                     End If
                 Loop
             Case Else
@@ -496,6 +506,6 @@ Error_Handler:
                 Return ""
         End Select
 Error_Handler:
-        Return ""
+        Throw Err.GetException()
     End Function
 End Class

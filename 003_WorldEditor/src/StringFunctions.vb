@@ -10,7 +10,7 @@ Module StringFunctions
         Dim CurrentChar As Char
         Dim ResultMinus As Boolean
         Dim ResultDecPos As Boolean 'Determine in which way we should fill the resultant number when reading new numbers
-        Dim DivideFactor As Integer = 1
+        Dim DivideFactor As Double = 1
         Dim tempD As Double
         Dim tempDInt As Double
         Dim I As Integer
@@ -27,8 +27,6 @@ Module StringFunctions
             ElseIf CurrentChar >= "0"c And CurrentChar <= "9"c Then
                 tempD = AscW(CurrentChar) - 48
                 If ResultDecPos Then
-                    ' DivideFactor is an Integer, so a tenth fraction digit overflows it and
-                    ' raises OverflowException.
                     DivideFactor *= 10
                     tempDInt = DivideFactor
                     StringToDouble += tempD / tempDInt
@@ -85,7 +83,7 @@ Module StringFunctions
         tmpD = tmpD - tmpLI
         DoubleToString = IntegerToString(tmpLI) & "."
         For I As Integer = 1 To Decimals
-            DoubleToString &= ChrW(48 + System.Math.Truncate((tmpD * 10 ^ I) Mod 10))
+            DoubleToString &= ChrW(48 + System.Math.Truncate(System.Math.Round(tmpD * 10 ^ I, Decimals - I) Mod 10))
         Next
         DoubleToString = RemoveRedundantZeroes(DoubleToString)
     End Function
@@ -151,9 +149,9 @@ Module StringFunctions
         If tempI = -1 Then Return "" Else Return Mid$(FileName, 1, tempI)
     End Function
     Friend Function ExtensionlessFileName(ByVal FileName As String) As String
-        ' The last dot may be in a folder name: "dir.v2\file" gives "dir".
+        ' A dot in a folder name is not an extension: "dir.v2\file" stays as it is.
         Dim tempI As Integer = FindLastChar(FileName, "."c)
-        If tempI = -1 Then Return FileName Else Return Mid$(FileName, 1, tempI)
+        If tempI <= FindLastSlash(FileName) Then Return FileName Else Return Mid$(FileName, 1, tempI)
     End Function
     Friend Function FileNameWithoutPath(ByVal FileName As String) As String
         Dim tempI As Integer = FindLastSlash(FileName)

@@ -1,689 +1,948 @@
 namespace AxQuareVik
 {
-    using System.Windows.Forms;
-    
-    
+    [System.Windows.Forms.AxHost.ClsidAttribute("{5e59055b-2f49-489b-ba8f-f3c50e51782d}")]
+    [System.ComponentModel.DesignTimeVisible(true)]
     public partial class AxMELROVEL : System.Windows.Forms.AxHost
     {
-        public virtual int Sound_Buffer_GetLastPlayedIndex(int soundBuffer)
+        public AxMELROVEL() : base("5e59055b-2f49-489b-ba8f-f3c50e51782d")
         {
-            if ((this.ocx == null))
+        }
+
+        // Events
+        public event System.EventHandler ClickEvent;
+
+        public event System.EventHandler DblClick;
+
+        public event _DDFPGEEvents_KeyDownEventHandler KeyDownEvent;
+
+        public event _DDFPGEEvents_KeyPressEventHandler KeyPressEvent;
+
+        public event _DDFPGEEvents_KeyUpEventHandler KeyUpEvent;
+
+        public event _DDFPGEEvents_MouseDownEventHandler MouseDownEvent;
+
+        public event _DDFPGEEvents_MouseMoveEventHandler MouseMoveEvent;
+
+        public event _DDFPGEEvents_MouseUpEventHandler MouseUpEvent;
+
+        // Methods
+        public virtual void CollisionShape_Delete(int collisionShape) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetLastPlayedIndex", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Delete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_GetLastPlayedIndex(soundBuffer);
-            return returnValue;
+            ocx.CollisionShape_Delete(collisionShape);
         }
-        
-        public virtual void Sound_PlaceGlobalListener(float pos_X, float pos_Y, float pos_Z, float front_X, float front_Y, float front_Z, float up_X, float up_Y, float up_Z)
+
+        public virtual int CollisionShape_Create_Box(float halfWidth, float halfHeight, float halfDepth)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_PlaceGlobalListener", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Create_Box", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Sound_PlaceGlobalListener(pos_X, pos_Y, pos_Z, front_X, front_Y, front_Z, up_X, up_Y, up_Z);
+            return ocx.CollisionShape_Create_Box(halfWidth, halfHeight, halfDepth);
         }
-        
-        public virtual int Sound_Buffer_IsPlaying(int soundBuffer, int index)
+
+        public virtual int CollisionShape_Create_Sphere(float radius)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_IsPlaying", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Create_Sphere", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_IsPlaying(soundBuffer, index);
-            return returnValue;
+            return ocx.CollisionShape_Create_Sphere(radius);
         }
-        
-        public virtual float Sound_Buffer_GetSpeed(int soundBuffer, int index)
+
+        public virtual int CollisionShape_Create_StaticPlane(float nX, float nY, float nZ, float d)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetSpeed", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Create_StaticPlane", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.Sound_Buffer_GetSpeed(soundBuffer, index)));
-            return returnValue;
+            return ocx.CollisionShape_Create_StaticPlane(nX, nY, nZ, d);
         }
-        
-        public virtual float Sound_Buffer_GetVolume(int soundBuffer, int index)
+
+        public virtual int CollisionShape_Create_Cylinder(float halfWidth, float halfHeight, float halfDepth)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetVolume", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Create_Cylinder", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.Sound_Buffer_GetVolume(soundBuffer, index)));
-            return returnValue;
+            return ocx.CollisionShape_Create_Cylinder(halfWidth, halfHeight, halfDepth);
         }
-        
-        public virtual void Sound_Buffer_3D_GetPosition_OutV3(int soundBuffer, int index)
+
+        public virtual int CollisionShape_Create_Capsule(float radius, float halfHeight)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_3D_GetPosition_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Create_Capsule", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Sound_Buffer_3D_GetPosition_OutV3(soundBuffer, index);
+            return ocx.CollisionShape_Create_Capsule(radius, halfHeight);
         }
-        
-        public virtual void Sound_SetMetersPerDistanceUnit(float meters)
+
+        public virtual int CollisionShape_Create_Cone(float radius, float halfHeight)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_SetMetersPerDistanceUnit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Create_Cone", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Sound_SetMetersPerDistanceUnit(meters);
+            return ocx.CollisionShape_Create_Cone(radius, halfHeight);
         }
-        
-        public virtual float Sound_GetMetersPerDistanceUnit()
+
+        public virtual int CollisionShape_Create_HeightField_UsingCPUSurface(int cPUSurface, int upDimension, int channelIndex, float halfBoundHeight, int flipQuadEdges, int diamondPattern)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_GetMetersPerDistanceUnit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Create_HeightField_UsingCPUSurface", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.Sound_GetMetersPerDistanceUnit()));
-            return returnValue;
+            return ocx.CollisionShape_Create_HeightField_UsingCPUSurface(cPUSurface, upDimension, channelIndex, halfBoundHeight, flipQuadEdges, diamondPattern);
         }
-        
-        public virtual int Sound_Buffer_GetNumberOfChannels(int soundBuffer)
-        {
-            if ((this.ocx == null))
+
+        public virtual void CollisionShape_SetLocalScaling(int collisionShape, float x, float y, float z) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetNumberOfChannels", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_SetLocalScaling", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_GetNumberOfChannels(soundBuffer);
-            return returnValue;
+            ocx.CollisionShape_SetLocalScaling(collisionShape, x, y, z);
         }
-        
-        public virtual int Sound_Buffer_GetNumberOfSamplesPerChannel(int soundBuffer)
-        {
-            if ((this.ocx == null))
+
+        public virtual void CollisionShape_GetLocalScaling_OutV3(int collisionShape) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetNumberOfSamplesPerChannel", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_GetLocalScaling_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_GetNumberOfSamplesPerChannel(soundBuffer);
-            return returnValue;
+            ocx.CollisionShape_GetLocalScaling_OutV3(collisionShape);
         }
-        
-        public virtual int Sound_Buffer_GetSamplesPerSecond(int soundBuffer)
+
+        public virtual int CollisionShape_Create_Compound()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetSamplesPerSecond", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Create_Compound", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_GetSamplesPerSecond(soundBuffer);
-            return returnValue;
+            return ocx.CollisionShape_Create_Compound();
         }
-        
-        public virtual int Sound_Buffer_CreateEmpty(int numberOfCopies, int createAs3DSound, int samplesPerSecond, int numberOfChannels, int numberOfSamplesPerChannel)
-        {
-            if ((this.ocx == null))
+
+        public virtual void CollisionShape_Compound_AddChild(int compoundShape, int childShape, float pos_X, float pos_Y, float pos_Z, float xAxis_X, float xAxis_Y, float xAxis_Z, float yAxis_X, float yAxis_Y, float yAxis_Z) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_CreateEmpty", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Compound_AddChild", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_CreateEmpty(numberOfCopies, createAs3DSound, samplesPerSecond, numberOfChannels, numberOfSamplesPerChannel);
-            return returnValue;
+            ocx.CollisionShape_Compound_AddChild(compoundShape, childShape, pos_X, pos_Y, pos_Z, xAxis_X, xAxis_Y, xAxis_Z, yAxis_X, yAxis_Y, yAxis_Z);
         }
-        
-        public virtual int Sound_Buffer_Editable_Update(int soundBuffer)
+
+        public virtual int CollisionShape_Create_ConvexHull()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_Editable_Update", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Create_ConvexHull", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_Editable_Update(soundBuffer);
-            return returnValue;
+            return ocx.CollisionShape_Create_ConvexHull();
         }
-        
-        public virtual void Sound_Buffer_Editable_SetSample(int soundBuffer, int time, int channel, float newValue)
+
+        public virtual int CollisionShape_Create_ConvexHull_FromModel(int model, int detailLevel, int quality, float weldingTreshold, int useVertexSelection)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_Editable_SetSample", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Create_ConvexHull_FromModel", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Sound_Buffer_Editable_SetSample(soundBuffer, time, channel, newValue);
+            return ocx.CollisionShape_Create_ConvexHull_FromModel(model, detailLevel, quality, weldingTreshold, useVertexSelection);
         }
-        
-        public virtual float Sound_Buffer_Editable_GetSample(int soundBuffer, int time, int channel)
-        {
-            if ((this.ocx == null))
+
+        public virtual void CollisionShape_ConvexHull_AddPoint(int convexHullShape, float x, float y, float z) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_Editable_GetSample", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_ConvexHull_AddPoint", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.Sound_Buffer_Editable_GetSample(soundBuffer, time, channel)));
-            return returnValue;
+            ocx.CollisionShape_ConvexHull_AddPoint(convexHullShape, x, y, z);
         }
-        
-        public virtual int Windows_GetCursorPos_X()
+
+        public virtual int CollisionShape_ConvexHull_GetNumberOfPoints(int convexHullShape)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Windows_GetCursorPos_X", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_ConvexHull_GetNumberOfPoints", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Windows_GetCursorPos_X();
-            return returnValue;
+            return ocx.CollisionShape_ConvexHull_GetNumberOfPoints(convexHullShape);
         }
-        
-        public virtual int Windows_GetCursorPos_Y()
-        {
-            if ((this.ocx == null))
+
+        public virtual void CollisionShape_ConvexHull_GetPoint_OutV3(int convexHullShape, int index) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Windows_GetCursorPos_Y", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_ConvexHull_GetPoint_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Windows_GetCursorPos_Y();
-            return returnValue;
+            ocx.CollisionShape_ConvexHull_GetPoint_OutV3(convexHullShape, index);
         }
-        
-        public virtual void Windows_SetCursorPos(int x, int y)
-        {
-            if ((this.ocx == null))
+
+        public virtual void CollisionShape_ConvexHull_Optimize(int convexHullShape, int quality, float weldingTreshold) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Windows_SetCursorPos", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_ConvexHull_Optimize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Windows_SetCursorPos(x, y);
+            ocx.CollisionShape_ConvexHull_Optimize(convexHullShape, quality, weldingTreshold);
         }
-        
-        public virtual int BoneFrame_CreateEmpty()
+
+        public virtual int CollisionShape_ConvexHull_MakeCopy(int oldConvexHullShape)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BoneFrame_CreateEmpty", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_ConvexHull_MakeCopy", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.BoneFrame_CreateEmpty();
-            return returnValue;
+            return ocx.CollisionShape_ConvexHull_MakeCopy(oldConvexHullShape);
         }
-        
-        public virtual int BoneFrame_CreateFromDefaultPose(int model)
-        {
-            if ((this.ocx == null))
+
+        public virtual void CollisionShape_GetLocalInertiaPerMass_OutV3(int collisionShape) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BoneFrame_CreateFromDefaultPose", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_GetLocalInertiaPerMass_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.BoneFrame_CreateFromDefaultPose(model);
-            return returnValue;
+            ocx.CollisionShape_GetLocalInertiaPerMass_OutV3(collisionShape);
         }
-        
-        public virtual void BoneFrame_Delete(int boneFrame)
+
+        public virtual float CollisionShape_GetRadius(int collisionShape)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BoneFrame_Delete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_GetRadius", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.BoneFrame_Delete(boneFrame);
+            return ocx.CollisionShape_GetRadius(collisionShape);
         }
-        
-        public virtual void BoneFrame_GetPosition_OutV3(int boneFrame, int boneIndex)
+
+        public virtual float CollisionShape_GetHalfWidth(int collisionShape)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BoneFrame_GetPosition_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_GetHalfWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.BoneFrame_GetPosition_OutV3(boneFrame, boneIndex);
+            return ocx.CollisionShape_GetHalfWidth(collisionShape);
         }
-        
-        public virtual void LightSource_SetShadowTransparency(int lightSource, float newValue)
+
+        public virtual float CollisionShape_GetHalfHeight(int collisionShape)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetShadowTransparency", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_GetHalfHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_SetShadowTransparency(lightSource, newValue);
+            return ocx.CollisionShape_GetHalfHeight(collisionShape);
         }
-        
-        public virtual float LightSource_GetShadowTransparency(int lightSource)
+
+        public virtual float CollisionShape_GetHalfDepth(int collisionShape)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetShadowTransparency", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_GetHalfDepth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetShadowTransparency(lightSource)));
-            return returnValue;
+            return ocx.CollisionShape_GetHalfDepth(collisionShape);
         }
-        
-        public virtual void LightSource_SetResolutionGroup(int lightSource, int newValue)
+
+        public virtual int CollisionShape_GetNumberOfChildren(int collisionShape)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetResolutionGroup", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_GetNumberOfChildren", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_SetResolutionGroup(lightSource, newValue);
+            return ocx.CollisionShape_GetNumberOfChildren(collisionShape);
         }
-        
-        public virtual int LightSource_GetResolutionGroup(int lightSource)
+
+        public virtual int CollisionShape_Compound_GetChild_OutM4(int compoundShape, int index)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetResolutionGroup", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CollisionShape_Compound_GetChild_OutM4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_GetResolutionGroup(lightSource);
-            return returnValue;
+            return ocx.CollisionShape_Compound_GetChild_OutM4(compoundShape, index);
         }
-        
-        public virtual void LightSource_SetDepthAtlasResolution(int newValue)
-        {
-            if ((this.ocx == null))
+
+        public virtual void RigidBody_GetLinearVelocity_OutV3(int rigidBody) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetDepthAtlasResolution", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetLinearVelocity_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_SetDepthAtlasResolution(newValue);
+            ocx.RigidBody_GetLinearVelocity_OutV3(rigidBody);
         }
-        
-        public virtual int LightSource_GetDepthAtlasResolution()
-        {
-            if ((this.ocx == null))
+
+        public virtual void RigidBody_GetAngularVelocity_OutV3(int rigidBody) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetDepthAtlasResolution", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetAngularVelocity_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_GetDepthAtlasResolution();
-            return returnValue;
+            ocx.RigidBody_GetAngularVelocity_OutV3(rigidBody);
         }
-        
-        public virtual int LightSource_Create_Sun_Shadowcasting_SingleLayer(float pos_X, float pos_Y, float pos_Z, float dir_X, float dir_Y, float dir_Z, float up_X, float up_Y, float up_Z, float nearClip, float farClip, float red, float green, float blue, float halfWidth, float halfHeight, float shadowTransparency, int resolutionGroup, float outsideIntensity, float fadeSize)
-        {
-            if ((this.ocx == null))
+
+        public virtual void RigidBody_SetLinearVelocity(int rigidBody, float vel_X, float vel_Y, float vel_Z) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Sun_Shadowcasting_SingleLayer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_SetLinearVelocity", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_Create_Sun_Shadowcasting_SingleLayer(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, nearClip, farClip, red, green, blue, halfWidth, halfHeight, shadowTransparency, resolutionGroup, outsideIntensity, fadeSize);
-            return returnValue;
+            ocx.RigidBody_SetLinearVelocity(rigidBody, vel_X, vel_Y, vel_Z);
         }
-        
-        public virtual void LightSource_SetOutsideIntensity(int lightSource, float newValue)
-        {
-            if ((this.ocx == null))
+
+        public virtual void RigidBody_SetAngularVelocity(int rigidBody, float vel_X, float vel_Y, float vel_Z) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetOutsideIntensity", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_SetAngularVelocity", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_SetOutsideIntensity(lightSource, newValue);
+            ocx.RigidBody_SetAngularVelocity(rigidBody, vel_X, vel_Y, vel_Z);
         }
-        
-        public virtual float LightSource_GetOutsideIntensity(int lightSource)
+
+        public virtual int RigidBody_Create_Kinematic(int collisionShape, float pos_X, float pos_Y, float pos_Z, float xAxis_X, float xAxis_Y, float xAxis_Z, float yAxis_X, float yAxis_Y, float yAxis_Z)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetOutsideIntensity", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_Create_Kinematic", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetOutsideIntensity(lightSource)));
-            return returnValue;
+            return ocx.RigidBody_Create_Kinematic(collisionShape, pos_X, pos_Y, pos_Z, xAxis_X, xAxis_Y, xAxis_Z, yAxis_X, yAxis_Y, yAxis_Z);
         }
-        
-        public virtual void LightSource_SetFadeSize(int lightSource, float newValue)
-        {
-            if ((this.ocx == null))
+
+        public virtual void RigidBody_SetActivationState(int rigidBody, int activationState) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetFadeSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_SetActivationState", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_SetFadeSize(lightSource, newValue);
+            ocx.RigidBody_SetActivationState(rigidBody, activationState);
         }
-        
-        public virtual float LightSource_GetFadeSize(int lightSource)
-        {
-            if ((this.ocx == null))
+
+        public virtual void RigidBody_SetFriction(int rigidBody, float friction) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetFadeSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_SetFriction", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetFadeSize(lightSource)));
-            return returnValue;
+            ocx.RigidBody_SetFriction(rigidBody, friction);
         }
-        
-        public virtual void LightSource_SetEnabled(int lightSource, int enabled)
+
+        public virtual float RigidBody_GetFriction(int rigidBody)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetEnabled", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetFriction", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_SetEnabled(lightSource, enabled);
+            return ocx.RigidBody_GetFriction(rigidBody);
         }
-        
-        public virtual int LightSource_GetEnabled(int lightSource)
-        {
-            if ((this.ocx == null))
+
+        public virtual void RigidBody_SetAnisotropicFriction(int rigidBody, float friction_X, float friction_Y, float friction_Z) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetEnabled", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_SetAnisotropicFriction", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_GetEnabled(lightSource);
-            return returnValue;
+            ocx.RigidBody_SetAnisotropicFriction(rigidBody, friction_X, friction_Y, friction_Z);
         }
-        
-        public virtual int CPUSurface_CreateFixed(int newWidth, int newHeight, float red, float green, float blue, float alpha)
-        {
-            if ((this.ocx == null))
+
+        public virtual void RigidBody_GetAnisotropicFriction_OutV3(int rigidBody) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_CreateFixed", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetAnisotropicFriction_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.CPUSurface_CreateFixed(newWidth, newHeight, red, green, blue, alpha);
-            return returnValue;
+            ocx.RigidBody_GetAnisotropicFriction_OutV3(rigidBody);
         }
-        
-        public virtual void CPUSurface_Delete(int cPUSurface)
-        {
-            if ((this.ocx == null))
+
+        public virtual void RigidBody_SetContinuousCollisionDetectionMotionTreshold(int rigidBody, float treshold) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_Delete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_SetContinuousCollisionDetectionMotionTreshold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.CPUSurface_Delete(cPUSurface);
+            ocx.RigidBody_SetContinuousCollisionDetectionMotionTreshold(rigidBody, treshold);
         }
-        
-        public virtual int CPUSurface_GetWidth(int cPUSurface)
+
+        public virtual float RigidBody_GetContinuousCollisionDetectionMotionTreshold(int rigidBody)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_GetWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetContinuousCollisionDetectionMotionTreshold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.CPUSurface_GetWidth(cPUSurface);
-            return returnValue;
+            return ocx.RigidBody_GetContinuousCollisionDetectionMotionTreshold(rigidBody);
         }
-        
-        public virtual int CPUSurface_GetHeight(int cPUSurface)
+
+        public virtual void RigidBody_Dynamic_SetLinearMass(int rigidBody, float linearMass) 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_Dynamic_SetLinearMass", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.RigidBody_Dynamic_SetLinearMass(rigidBody, linearMass);
+        }
+
+        public virtual float RigidBody_GetLinearMass(int rigidBody)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetLinearMass", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.RigidBody_GetLinearMass(rigidBody);
+        }
+
+        public virtual void RigidBody_Dynamic_SetLocalInertia(int rigidBody, float localInertia_X, float localInertia_Y, float localInertia_Z) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_GetHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_Dynamic_SetLocalInertia", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.CPUSurface_GetHeight(cPUSurface);
-            return returnValue;
+            ocx.RigidBody_Dynamic_SetLocalInertia(rigidBody, localInertia_X, localInertia_Y, localInertia_Z);
         }
-        
-        public virtual void CPUSurface_GetPixelColor_Clamped_OutV4(int cPUSurface, int x, int y)
+
+        public virtual void RigidBody_GetLocalInertia_OutV3(int rigidBody) 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetLocalInertia_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.RigidBody_GetLocalInertia_OutV3(rigidBody);
+        }
+
+        public virtual void RigidBody_GetTransformation_Interpolated_OutM4(int rigidBody, float timeOffset) 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetTransformation_Interpolated_OutM4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.RigidBody_GetTransformation_Interpolated_OutM4(rigidBody, timeOffset);
+        }
+
+        public virtual int RigidBody_GetCollisionPointsFromBody_OutCB(int rigidBody)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_GetPixelColor_Clamped_OutV4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetCollisionPointsFromBody_OutCB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.CPUSurface_GetPixelColor_Clamped_OutV4(cPUSurface, x, y);
+            return ocx.RigidBody_GetCollisionPointsFromBody_OutCB(rigidBody);
         }
-        
-        public virtual void CPUSurface_GetPixelColor_Border_OutV4(int cPUSurface, int x, int y, float defaultRed, float defaultGreen, float defaultBlue, float defaultAlpha)
+
+        public virtual int RigidBody_GetCollisionPointsBetweenBodies_OutCB(int rigidBodyA, int rigidBodyB)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetCollisionPointsBetweenBodies_OutCB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.RigidBody_GetCollisionPointsBetweenBodies_OutCB(rigidBodyA, rigidBodyB);
+        }
+
+        public virtual void RigidBody_GetVelocityAtPoint_OutV3(int rigidBody, float worldSpacePoint_X, float worldSpacePoint_Y, float worldSpacePoint_Z) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_GetPixelColor_Border_OutV4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetVelocityAtPoint_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.CPUSurface_GetPixelColor_Border_OutV4(cPUSurface, x, y, defaultRed, defaultGreen, defaultBlue, defaultAlpha);
+            ocx.RigidBody_GetVelocityAtPoint_OutV3(rigidBody, worldSpacePoint_X, worldSpacePoint_Y, worldSpacePoint_Z);
         }
-        
-        public virtual void CPUSurface_SetPixelColor_Ignore(int cPUSurface, int x, int y, float red, float green, float blue, float alpha)
+
+        public virtual int RigidBody_GetCollisionShape(int rigidBody)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetCollisionShape", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.RigidBody_GetCollisionShape(rigidBody);
+        }
+
+        public virtual void RigidBody_SetPosition(int rigidBody, float x, float y, float z) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_SetPixelColor_Ignore", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_SetPosition", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.CPUSurface_SetPixelColor_Ignore(cPUSurface, x, y, red, green, blue, alpha);
+            ocx.RigidBody_SetPosition(rigidBody, x, y, z);
         }
-        
-        public virtual void CPUSurface_FillWithColor(int cPUSurface, float red, float green, float blue, float alpha)
+
+        public virtual int Engine_Initiate()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Engine_Initiate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.Engine_Initiate();
+        }
+
+        public virtual void Engine_RemoveUnusedResources() 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Engine_RemoveUnusedResources", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.Engine_RemoveUnusedResources();
+        }
+
+        public virtual void Engine_SetAutomaticSwapChain(int automatic) 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Engine_SetAutomaticSwapChain", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.Engine_SetAutomaticSwapChain(automatic);
+        }
+
+        public virtual void Engine_SetCurrentDirectory_InSB() 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Engine_SetCurrentDirectory_InSB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.Engine_SetCurrentDirectory_InSB();
+        }
+
+        public virtual void Engine_UpdateSwapChain() 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Engine_UpdateSwapChain", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.Engine_UpdateSwapChain();
+        }
+
+        public virtual void Model_Delete(int model) 
+        { 
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Model_Delete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.Model_Delete(model);
+        }
+
+        public virtual void WriteToStringBuffer(int index, short newCharacter) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_FillWithColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("WriteToStringBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.CPUSurface_FillWithColor(cPUSurface, red, green, blue, alpha);
+            ocx.WriteToStringBuffer(index, newCharacter);
         }
-        
-        public virtual void CPUSurface_CopyRectFromDrawSurface(int input_DrawSurface, int output_CPUSurface, int sourceLeft, int sourceTop, int destLeft, int destTop, int width, int height)
+
+        public virtual short ReadFromStringBuffer(int index)
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_CopyRectFromDrawSurface", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ReadFromStringBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.CPUSurface_CopyRectFromDrawSurface(input_DrawSurface, output_CPUSurface, sourceLeft, sourceTop, destLeft, destTop, width, height);
+            return ocx.ReadFromStringBuffer(index);
         }
-        
-        public virtual void CPUSurface_SetPixelColor_Warning(int cPUSurface, int x, int y, float red, float green, float blue, float alpha)
+
+        public virtual int GetLengthOfStringBuffer()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetLengthOfStringBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            return ocx.GetLengthOfStringBuffer();
+        }
+
+        public virtual void SetLengthOfStringBuffer(int newSize) 
+        { 
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_SetPixelColor_Warning", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetLengthOfStringBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.CPUSurface_SetPixelColor_Warning(cPUSurface, x, y, red, green, blue, alpha);
+            ocx.SetLengthOfStringBuffer(newSize);
         }
-        
-        public virtual int Sound_Buffer_LoadFromFile_InSB(int numberOfCopies, int loadAs3DSound, int loadAsEditable)
+
+        public virtual float GetX1()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_LoadFromFile_InSB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetX1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_LoadFromFile_InSB(numberOfCopies, loadAs3DSound, loadAsEditable);
-            return returnValue;
+            return ocx.GetX1();
         }
-        
-        public virtual void Sound_Buffer_Editable_SaveToFile_InSB(int soundBuffer)
+
+        public virtual float GetY1()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_Editable_SaveToFile_InSB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetY1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Sound_Buffer_Editable_SaveToFile_InSB(soundBuffer);
+            return ocx.GetY1();
         }
-        
-        public virtual void Sound_Buffer_Delete(int soundBuffer)
+
+        public virtual float GetZ1()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_Delete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetZ1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Sound_Buffer_Delete(soundBuffer);
+            return ocx.GetZ1();
         }
-        
-        public virtual void Sound_Buffer_Play(int soundBuffer, int index, int fromBeginning, int looping)
+
+        public virtual float GetW1()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_Play", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetW1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Sound_Buffer_Play(soundBuffer, index, fromBeginning, looping);
+            return ocx.GetW1();
         }
-        
-        public virtual void Sound_Buffer_Stop(int soundBuffer, int index)
+
+        public virtual float GetX2()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_Stop", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetX2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Sound_Buffer_Stop(soundBuffer, index);
+            return ocx.GetX2();
         }
-        
-        public virtual void Enviroment_UpdateAutomaticDetailLevels(float x, float y, float z)
+
+        public virtual float GetY2()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Enviroment_UpdateAutomaticDetailLevels", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetY2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Enviroment_UpdateAutomaticDetailLevels(x, y, z);
+            return ocx.GetY2();
         }
-        
-        public virtual void Enviroment_UseAsSkyInstance(int instance)
+
+        public virtual float GetZ2()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Enviroment_UseAsSkyInstance", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetZ2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.Enviroment_UseAsSkyInstance(instance);
+            return ocx.GetZ2();
         }
-        
-        public virtual void LightSource_GetAmbientLight_OutV3()
+
+        public virtual float GetW2()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetAmbientLight_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetW2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_GetAmbientLight_OutV3();
+            return ocx.GetW2();
         }
-        
-        public virtual void LightSource_SetAmbientLight(float r, float g, float b)
+
+        public virtual float GetX3()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetAmbientLight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetX3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_SetAmbientLight(r, g, b);
+            return ocx.GetX3();
         }
-        
-        public virtual int LightSource_Create_Point_Shadowless(float pos_X, float pos_Y, float pos_Z, float radius, float r, float g, float b)
+
+        public virtual float GetY3()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Point_Shadowless", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetY3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_Create_Point_Shadowless(pos_X, pos_Y, pos_Z, radius, r, g, b);
-            return returnValue;
+            return ocx.GetY3();
         }
-        
-        public virtual int LightSource_Create_Sun_Shadowless(float dir_X, float dir_Y, float dir_Z, float r, float g, float b)
+
+        public virtual float GetZ3()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Sun_Shadowless", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetZ3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_Create_Sun_Shadowless(dir_X, dir_Y, dir_Z, r, g, b);
-            return returnValue;
+            return ocx.GetZ3();
         }
-        
-        public virtual int LightSource_Create_Spotlight_RoundAndSoft_Shadowless(float pos_X, float pos_Y, float pos_Z, float dir_X, float dir_Y, float dir_Z, float up_X, float up_Y, float up_Z, float radius, float r, float g, float b, float widthSlope, float heightSlope)
+
+        public virtual float GetW3()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Spotlight_RoundAndSoft_Shadowless", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetW3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_Create_Spotlight_RoundAndSoft_Shadowless(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, radius, r, g, b, widthSlope, heightSlope);
-            return returnValue;
+            return ocx.GetW3();
         }
-        
-        public virtual void LightSource_Delete(int lightSource)
+
+        public virtual float GetX4()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Delete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetX4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_Delete(lightSource);
+            return ocx.GetX4();
         }
-        
-        public virtual void LightSource_SetRadius(int lightSource, float newValue)
+
+        public virtual float GetY4()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetRadius", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetY4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_SetRadius(lightSource, newValue);
+            return ocx.GetY4();
         }
-        
-        public virtual float LightSource_GetRadius(int lightSource)
+
+        public virtual float GetZ4()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetRadius", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetZ4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetRadius(lightSource)));
-            return returnValue;
+            return ocx.GetZ4();
         }
-        
-        public virtual void LightSource_SetNearClip(int lightSource, float newValue)
+
+        public virtual float GetW4()
         {
-            if ((this.ocx == null))
+            if (ocx == null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetNearClip", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetW4", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_SetNearClip(lightSource, newValue);
+            return ocx.GetW4();
         }
-        
-        public virtual float LightSource_GetNearClip(int lightSource)
+
+        protected override void CreateSink()
         {
-            if ((this.ocx == null))
+            try
+            {
+                eventMulticaster = new AxMELROVELEventMulticaster(this);
+                cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(QuareVik._DDFPGEEvents));
+            }
+            catch (System.Exception)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetNearClip", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetNearClip(lightSource)));
-            return returnValue;
         }
-        
-        public virtual void LightSource_SetWidthSlope(int lightSource, float newValue)
+
+        protected override void DetachSink()
         {
-            if ((this.ocx == null))
+            try
+            {
+                cookie.Disconnect();
+            }
+            catch (System.Exception)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetWidthSlope", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LightSource_SetWidthSlope(lightSource, newValue);
         }
-        
-        public virtual float LightSource_GetWidthSlope(int lightSource)
+
+        protected override void AttachInterfaces()
         {
-            if ((this.ocx == null))
+            try
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetWidthSlope", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                ocx = (QuareVik._DDFPGE)GetOcx();
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetWidthSlope(lightSource)));
-            return returnValue;
+            catch (System.Exception)
+            {
+            }
         }
-        
-        public virtual void LightSource_SetHeightSlope(int lightSource, float newValue)
+
+        internal void RaiseOnClickEvent(object sender, System.EventArgs e)
         {
-            if ((this.ocx == null))
+            if (ClickEvent != null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetHeightSlope", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                ClickEvent(sender, e);
             }
-            this.ocx.LightSource_SetHeightSlope(lightSource, newValue);
         }
-        
-        public virtual float LightSource_GetHeightSlope(int lightSource)
+
+        internal void RaiseOnDblClick(object sender, System.EventArgs e)
         {
-            if ((this.ocx == null))
+            if (DblClick != null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetHeightSlope", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                DblClick(sender, e);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetHeightSlope(lightSource)));
-            return returnValue;
         }
-        
-        public virtual void LightSource_SetColor(int lightSource, float r, float g, float b)
+
+        internal void RaiseOnKeyDownEvent(object sender, _DDFPGEEvents_KeyDownEvent e)
         {
-            if ((this.ocx == null))
+            if (KeyDownEvent != null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                KeyDownEvent(sender, e);
             }
-            this.ocx.LightSource_SetColor(lightSource, r, g, b);
         }
-        
-        public virtual void LightSource_GetColor_OutV3(int lightSource)
+
+        internal void RaiseOnKeyPressEvent(object sender, _DDFPGEEvents_KeyPressEvent e)
         {
-            if ((this.ocx == null))
+            if (KeyPressEvent != null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetColor_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                KeyPressEvent(sender, e);
             }
-            this.ocx.LightSource_GetColor_OutV3(lightSource);
         }
-        
-        public virtual void LightSource_SetPos(int lightSource, float x, float y, float z)
+
+        internal void RaiseOnKeyUpEvent(object sender, _DDFPGEEvents_KeyUpEvent e)
         {
-            if ((this.ocx == null))
+            if (KeyUpEvent != null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetPos", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                KeyUpEvent(sender, e);
             }
-            this.ocx.LightSource_SetPos(lightSource, x, y, z);
         }
-        
-        public virtual void LightSource_GetPos_OutV3(int lightSource)
+
+        internal void RaiseOnMouseDownEvent(object sender, _DDFPGEEvents_MouseDownEvent e)
         {
-            if ((this.ocx == null))
+            if (MouseDownEvent != null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetPos_OutV3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                MouseDownEvent(sender, e);
             }
-            this.ocx.LightSource_GetPos_OutV3(lightSource);
         }
-        
-        public virtual void LightSource_SetDirection(int lightSource, float dir_X, float dir_Y, float dir_Z, float up_X, float up_Y, float up_Z)
+
+        internal void RaiseOnMouseMoveEvent(object sender, _DDFPGEEvents_MouseMoveEvent e)
         {
-            if ((this.ocx == null))
+            if (MouseMoveEvent != null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_SetDirection", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                MouseMoveEvent(sender, e);
             }
-            this.ocx.LightSource_SetDirection(lightSource, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z);
         }
-        
-        public virtual void LightSource_GetAxisSystem_OutM3(int lightSource)
+
+        internal void RaiseOnMouseUpEvent(object sender, _DDFPGEEvents_MouseUpEvent e)
         {
-            if ((this.ocx == null))
+            if (MouseUpEvent != null)
             {
-                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetAxisSystem_OutM3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+                MouseUpEvent(sender, e);
             }
-            this.ocx.LightSource_GetAxisSystem_OutM3(lightSource);
+        }
+
+        // Private fields
+        private QuareVik._DDFPGE ocx;
+        private AxMELROVELEventMulticaster eventMulticaster;
+        private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
+    }
+
+    public delegate void _DDFPGEEvents_KeyDownEventHandler(object sender, _DDFPGEEvents_KeyDownEvent e);
+
+    public class _DDFPGEEvents_KeyDownEvent
+    {
+        public short keyCode;
+        public short shift;
+
+        public _DDFPGEEvents_KeyDownEvent(short keyCode, short shift)
+        {
+            this.keyCode = keyCode;
+            this.shift = shift;
+        }
+    }
+
+    public delegate void _DDFPGEEvents_KeyPressEventHandler(object sender, _DDFPGEEvents_KeyPressEvent e);
+
+    public class _DDFPGEEvents_KeyPressEvent
+    {
+        public short keyAscii;
+
+        public _DDFPGEEvents_KeyPressEvent(short keyAscii)
+        {
+            this.keyAscii = keyAscii;
+        }
+    }
+
+    public delegate void _DDFPGEEvents_KeyUpEventHandler(object sender, _DDFPGEEvents_KeyUpEvent e);
+
+    public class _DDFPGEEvents_KeyUpEvent
+    {
+        public short keyCode;
+        public short shift;
+
+        public _DDFPGEEvents_KeyUpEvent(short keyCode, short shift)
+        {
+            this.keyCode = keyCode;
+            this.shift = shift;
+        }
+    }
+
+    public delegate void _DDFPGEEvents_MouseDownEventHandler(object sender, _DDFPGEEvents_MouseDownEvent e);
+
+    public class _DDFPGEEvents_MouseDownEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+
+        public _DDFPGEEvents_MouseDownEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+
+    public delegate void _DDFPGEEvents_MouseMoveEventHandler(object sender, _DDFPGEEvents_MouseMoveEvent e);
+
+    public class _DDFPGEEvents_MouseMoveEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+
+        public _DDFPGEEvents_MouseMoveEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+
+    public delegate void _DDFPGEEvents_MouseUpEventHandler(object sender, _DDFPGEEvents_MouseUpEvent e);
+
+    public class _DDFPGEEvents_MouseUpEvent
+    {
+        public short button;
+        public short shift;
+        public int x;
+        public int y;
+
+        public _DDFPGEEvents_MouseUpEvent(short button, short shift, int x, int y)
+        {
+            this.button = button;
+            this.shift = shift;
+            this.x = x;
+            this.y = y;
+        }
+    }
+
+    public class AxMELROVELEventMulticaster : QuareVik._DDFPGEEvents
+    {
+        private AxMELROVEL parent;
+
+        public AxMELROVELEventMulticaster(AxMELROVEL parent)
+        {
+            this.parent = parent;
+        }
+
+        public virtual void Click()
+        {
+            parent.RaiseOnClickEvent(parent, System.EventArgs.Empty);
+        }
+
+        public virtual void DblClick()
+        {
+            parent.RaiseOnDblClick(parent, System.EventArgs.Empty);
+        }
+
+        public virtual void KeyDown(ref short keyCode, short shift)
+        {
+            _DDFPGEEvents_KeyDownEvent keydownEvent = new _DDFPGEEvents_KeyDownEvent(keyCode, shift);
+            parent.RaiseOnKeyDownEvent(parent, keydownEvent);
+            keyCode = keydownEvent.keyCode;
+        }
+
+        public virtual void KeyPress(ref short keyAscii)
+        {
+            _DDFPGEEvents_KeyPressEvent keypressEvent = new _DDFPGEEvents_KeyPressEvent(keyAscii);
+            parent.RaiseOnKeyPressEvent(parent, keypressEvent);
+            keyAscii = keypressEvent.keyAscii;
+        }
+
+        public virtual void KeyUp(ref short keyCode, short shift)
+        {
+            _DDFPGEEvents_KeyUpEvent keyupEvent = new _DDFPGEEvents_KeyUpEvent(keyCode, shift);
+            parent.RaiseOnKeyUpEvent(parent, keyupEvent);
+            keyCode = keyupEvent.keyCode;
+        }
+
+        public virtual void MouseDown(short button, short shift, int x, int y)
+        {
+            parent.RaiseOnMouseDownEvent(parent, new _DDFPGEEvents_MouseDownEvent(button, shift, x, y));
+        }
+
+        public virtual void MouseMove(short button, short shift, int x, int y)
+        {
+            parent.RaiseOnMouseMoveEvent(parent, new _DDFPGEEvents_MouseMoveEvent(button, shift, x, y));
+        }
+
+        public virtual void MouseUp(short button, short shift, int x, int y)
+        {
+            parent.RaiseOnMouseUpEvent(parent, new _DDFPGEEvents_MouseUpEvent(button, shift, x, y));
         }
     }
 }

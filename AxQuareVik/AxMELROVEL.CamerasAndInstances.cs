@@ -6,7 +6,7 @@ namespace AxQuareVik
     {
         public virtual void Camera_Delete(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_Delete", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -14,34 +14,31 @@ namespace AxQuareVik
         }
         public virtual float Camera_GetFieldOfViewInRadians(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_GetFieldOfViewInRadians", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float __retVal = (float)this.ocx.Camera_GetFieldOfViewInRadians(camera);
-            return __retVal;
+            return this.ocx.Camera_GetFieldOfViewInRadians(camera);
         }
         public virtual float Camera_GetFieldOfViewInDegrees(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_GetFieldOfViewInDegrees", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float __retVal = (float)this.ocx.Camera_GetFieldOfViewInDegrees(camera);
-            return __retVal;
+            return this.ocx.Camera_GetFieldOfViewInDegrees(camera);
         }
         public virtual int Camera_IsFieldOfViewVertical(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_IsFieldOfViewVertical", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Camera_IsFieldOfViewVertical(camera);
-            return __retVal;
+            return this.ocx.Camera_IsFieldOfViewVertical(camera);
         }
         public virtual void Camera_Get4x4System_OutM4(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_Get4x4System_OutM4", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -49,7 +46,7 @@ namespace AxQuareVik
         }
         public virtual void Camera_GiveCuttingPlane(int camera, float nX, float nY, float nZ, float d, float refractiveMultiplier)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_GiveCuttingPlane", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -57,7 +54,7 @@ namespace AxQuareVik
         }
         public virtual void Camera_RemoveCuttingPlane(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_RemoveCuttingPlane", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -65,16 +62,15 @@ namespace AxQuareVik
         }
         public virtual int Camera_HasCuttingPlane(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_HasCuttingPlane", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Camera_HasCuttingPlane(camera);
-            return __retVal;
+            return this.ocx.Camera_HasCuttingPlane(camera);
         }
         public virtual void Camera_GetCuttingPlane_OutV4(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_GetCuttingPlane_OutV4", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -82,25 +78,23 @@ namespace AxQuareVik
         }
         public virtual float Camera_GetRefractiveMultiplier(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_GetRefractiveMultiplier", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float __retVal = (float)this.ocx.Camera_GetRefractiveMultiplier(camera);
-            return __retVal;
+            return this.ocx.Camera_GetRefractiveMultiplier(camera);
         }
         public virtual int Camera_IsOrthogonal(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_IsOrthogonal", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Camera_IsOrthogonal(camera);
-            return __retVal;
+            return this.ocx.Camera_IsOrthogonal(camera);
         }
         public virtual void Camera_SetOrthogonal(int camera, int orthogonal)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_SetOrthogonal", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -108,16 +102,15 @@ namespace AxQuareVik
         }
         public virtual float Camera_GetHalfWidth(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_GetHalfWidth", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float __retVal = (float)this.ocx.Camera_GetHalfWidth(camera);
-            return __retVal;
+            return this.ocx.Camera_GetHalfWidth(camera);
         }
         public virtual void Camera_SetHalfWidth(int camera, float halfWidth)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_SetHalfWidth", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -125,16 +118,15 @@ namespace AxQuareVik
         }
         public virtual float Camera_GetHalfHeight(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_GetHalfHeight", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float __retVal = (float)this.ocx.Camera_GetHalfHeight(camera);
-            return __retVal;
+            return this.ocx.Camera_GetHalfHeight(camera);
         }
         public virtual void Camera_SetHalfHeight(int camera, float halfHeight)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_SetHalfHeight", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -142,7 +134,7 @@ namespace AxQuareVik
         }
         public virtual void Camera_GetDirection_OutV3(int camera)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Camera_GetDirection_OutV3", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -150,7 +142,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_SetPosition(int instance, float x, float y, float z)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetPosition", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -158,7 +150,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_SetXAxis(int instance, float x, float y, float z)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetXAxis", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -166,7 +158,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_SetYAxis(int instance, float x, float y, float z)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetYAxis", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -174,7 +166,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_SetZAxis(int instance, float x, float y, float z)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetZAxis", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -182,7 +174,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_GetPosition_OutV3(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetPosition_OutV3", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -190,7 +182,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_GetXAxis_OutV3(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetXAxis_OutV3", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -198,7 +190,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_GetYAxis_OutV3(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetYAxis_OutV3", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -206,7 +198,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_GetZAxis_OutV3(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetZAxis_OutV3", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -214,7 +206,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_SetVisibility(int instance, int shaderChannel, int visible)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetVisibility", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -222,16 +214,15 @@ namespace AxQuareVik
         }
         public virtual int Instance_GetVisibility(int instance, int shaderChannel)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetVisibility", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Instance_GetVisibility(instance, shaderChannel);
-            return __retVal;
+            return this.ocx.Instance_GetVisibility(instance, shaderChannel);
         }
         public virtual void Instance_SetMirrored(int instance, int mirrored)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetMirrored", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -239,16 +230,15 @@ namespace AxQuareVik
         }
         public virtual int Instance_GetMirrored(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetMirrored", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Instance_GetMirrored(instance);
-            return __retVal;
+            return this.ocx.Instance_GetMirrored(instance);
         }
         public virtual void Instance_Delete(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_Delete", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -256,7 +246,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_SetColor(int instance, float red, float green, float blue, float alpha)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetColor", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -264,7 +254,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_GetColor_OutV4(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetColor_OutV4", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -272,7 +262,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_Get4x4System_OutM4(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_Get4x4System_OutM4", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -280,7 +270,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_SetTextureOverride(int instance, int overrideChannel, int drawSurfaceOrTexture)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetTextureOverride", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -288,16 +278,15 @@ namespace AxQuareVik
         }
         public virtual int Instance_GetTextureOverride(int instance, int overrideChannel)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetTextureOverride", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Instance_GetTextureOverride(instance, overrideChannel);
-            return __retVal;
+            return this.ocx.Instance_GetTextureOverride(instance, overrideChannel);
         }
         public virtual void Instance_SetDetailLevel(int instance, int detailLevel)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetDetailLevel", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -305,16 +294,15 @@ namespace AxQuareVik
         }
         public virtual int Instance_GetDetailLevel(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetDetailLevel", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Instance_GetDetailLevel(instance);
-            return __retVal;
+            return this.ocx.Instance_GetDetailLevel(instance);
         }
         public virtual void Instance_SetAutoDetailLevel(int instance, int autoDetailLevel)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetAutoDetailLevel", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -322,16 +310,15 @@ namespace AxQuareVik
         }
         public virtual int Instance_GetAutoDetailLevel(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetAutoDetailLevel", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Instance_GetAutoDetailLevel(instance);
-            return __retVal;
+            return this.ocx.Instance_GetAutoDetailLevel(instance);
         }
         public virtual void Instance_AssignBoneFrame(int instance, int boneFrame)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_AssignBoneFrame", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -339,7 +326,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_PlaceAtRigidBody(int instance, int rigidBody, int useLocalScaling)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_PlaceAtRigidBody", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -347,7 +334,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_PlaceAtRigidBody_Interpolated(int instance, int rigidBody, float timeOffset, int useLocalScaling)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_PlaceAtRigidBody_Interpolated", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -355,7 +342,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_FollowRigidBody(int instance, int rigidBody, int useLocalScaling)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_FollowRigidBody", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -363,16 +350,15 @@ namespace AxQuareVik
         }
         public virtual int Instance_GetFollowedRigidBody(int instance)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetFollowedRigidBody", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Instance_GetFollowedRigidBody(instance);
-            return __retVal;
+            return this.ocx.Instance_GetFollowedRigidBody(instance);
         }
         public virtual void Instance_SetDetailLevel_Float(int instance, float detailLevel)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetDetailLevel_Float", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -380,7 +366,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Shape_SetYAxis(int model, int shapeIndex, float x, float y, float z)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SetYAxis", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -388,7 +374,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Shape_GetYAxis_OutV3(int model, int shapeIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_GetYAxis_OutV3", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -396,7 +382,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Shape_SetZAxis(int model, int shapeIndex, float x, float y, float z)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SetZAxis", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -404,7 +390,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Shape_GetZAxis_OutV3(int model, int shapeIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_GetZAxis_OutV3", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -412,7 +398,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Shape_SetShapeType(int model, int shapeIndex, int shapeType)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SetShapeType", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -420,16 +406,15 @@ namespace AxQuareVik
         }
         public virtual int Model_Shape_GetShapeType(int model, int shapeIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_GetShapeType", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Model_Shape_GetShapeType(model, shapeIndex);
-            return __retVal;
+            return this.ocx.Model_Shape_GetShapeType(model, shapeIndex);
         }
         public virtual void Model_Shape_SetCollisionType(int model, int shapeIndex, int collisionType)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SetCollisionType", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -437,16 +422,15 @@ namespace AxQuareVik
         }
         public virtual int Model_Shape_GetCollisionType(int model, int shapeIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_GetCollisionType", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Model_Shape_GetCollisionType(model, shapeIndex);
-            return __retVal;
+            return this.ocx.Model_Shape_GetCollisionType(model, shapeIndex);
         }
         public virtual void Model_Shape_SetRadius(int model, int shapeIndex, float radius)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SetRadius", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -454,16 +438,15 @@ namespace AxQuareVik
         }
         public virtual float Model_Shape_GetRadius(int model, int shapeIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_GetRadius", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float __retVal = (float)this.ocx.Model_Shape_GetRadius(model, shapeIndex);
-            return __retVal;
+            return this.ocx.Model_Shape_GetRadius(model, shapeIndex);
         }
         public virtual void Model_Shape_SetHalfWidth(int model, int shapeIndex, float halfWidth)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SetHalfWidth", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -471,16 +454,15 @@ namespace AxQuareVik
         }
         public virtual float Model_Shape_GetHalfWidth(int model, int shapeIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_GetHalfWidth", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float __retVal = (float)this.ocx.Model_Shape_GetHalfWidth(model, shapeIndex);
-            return __retVal;
+            return this.ocx.Model_Shape_GetHalfWidth(model, shapeIndex);
         }
         public virtual void Model_Shape_SetHalfHeight(int model, int shapeIndex, float halfHeight)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SetHalfHeight", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -488,16 +470,15 @@ namespace AxQuareVik
         }
         public virtual float Model_Shape_GetHalfHeight(int model, int shapeIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_GetHalfHeight", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float __retVal = (float)this.ocx.Model_Shape_GetHalfHeight(model, shapeIndex);
-            return __retVal;
+            return this.ocx.Model_Shape_GetHalfHeight(model, shapeIndex);
         }
         public virtual void Model_Shape_SetHalfDepth(int model, int shapeIndex, float halfDepth)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SetHalfDepth", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -505,25 +486,23 @@ namespace AxQuareVik
         }
         public virtual float Model_Shape_GetHalfDepth(int model, int shapeIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_GetHalfDepth", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float __retVal = (float)this.ocx.Model_Shape_GetHalfDepth(model, shapeIndex);
-            return __retVal;
+            return this.ocx.Model_Shape_GetHalfDepth(model, shapeIndex);
         }
         public virtual int Model_Shape_GetNumberOfPoints(int model, int shapeIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_GetNumberOfPoints", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Model_Shape_GetNumberOfPoints(model, shapeIndex);
-            return __retVal;
+            return this.ocx.Model_Shape_GetNumberOfPoints(model, shapeIndex);
         }
         public virtual void Model_Shape_GetPoint_OutV3(int model, int shapeIndex, int pointIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_GetPoint_OutV3", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -531,7 +510,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Shape_SetPoint(int model, int shapeIndex, int pointIndex, float x, float y, float z)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SetPoint", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -539,16 +518,15 @@ namespace AxQuareVik
         }
         public virtual int Model_Shape_InsertPoint(int model, int shapeIndex, float x, float y, float z)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_InsertPoint", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Model_Shape_InsertPoint(model, shapeIndex, x, y, z);
-            return __retVal;
+            return this.ocx.Model_Shape_InsertPoint(model, shapeIndex, x, y, z);
         }
         public virtual void Model_Shape_DeletePoint(int model, int shapeIndex, int pointIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_DeletePoint", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -556,7 +534,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Shape_DeletePoint_PreserveOrder(int model, int shapeIndex, int pointIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_DeletePoint_PreserveOrder", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -564,7 +542,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Shape_SwapOrder(int model, int shapeIndexA, int shapeIndexB)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SwapOrder", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -572,7 +550,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Shape_SwapPointOrder(int model, int shapeIndex, int pointIndexA, int pointIndexB)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_SwapPointOrder", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -580,7 +558,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_SetUserDefinedData(int instance, int index, float x, float y, float z, float w)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_SetUserDefinedData", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -588,7 +566,7 @@ namespace AxQuareVik
         }
         public virtual void Instance_GetUserDefinedData_OutV4(int instance, int index)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_GetUserDefinedData_OutV4", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -596,16 +574,15 @@ namespace AxQuareVik
         }
         public virtual int Instance_Create(int model)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_Create", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int __retVal = this.ocx.Instance_Create(model);
-            return __retVal;
+            return this.ocx.Instance_Create(model);
         }
         public virtual void Instance_ReplaceModel(int instance, int model)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Instance_ReplaceModel", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -613,7 +590,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Bone_GetObjectSpacePos_OutV3(int model, int boneIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Bone_GetObjectSpacePos_OutV3", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -621,7 +598,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Bone_SetParentSpacePos(int model, int boneIndex, float x, float y, float z)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Bone_SetParentSpacePos", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -629,7 +606,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Bone_GetParentSpacePos_OutV3(int model, int boneIndex)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Bone_GetParentSpacePos_OutV3", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
@@ -637,7 +614,7 @@ namespace AxQuareVik
         }
         public virtual void Model_Bone_SetYAxis(int model, int boneIndex, float x, float y, float z)
         {
-            if((object)this.ocx == null)
+            if(this.ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Bone_SetYAxis", AxHost.ActiveXInvokeKind.MethodInvoke);
             }

@@ -11,8 +11,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetLastPlayedIndex", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_GetLastPlayedIndex(soundBuffer);
-            return returnValue;
+            return this.ocx.Sound_Buffer_GetLastPlayedIndex(soundBuffer);
         }
         
         public virtual void Sound_PlaceGlobalListener(float pos_X, float pos_Y, float pos_Z, float front_X, float front_Y, float front_Z, float up_X, float up_Y, float up_Z)
@@ -30,8 +29,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_IsPlaying", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_IsPlaying(soundBuffer, index);
-            return returnValue;
+            return this.ocx.Sound_Buffer_IsPlaying(soundBuffer, index);
         }
         
         public virtual float Sound_Buffer_GetSpeed(int soundBuffer, int index)
@@ -40,8 +38,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetSpeed", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.Sound_Buffer_GetSpeed(soundBuffer, index)));
-            return returnValue;
+            return this.ocx.Sound_Buffer_GetSpeed(soundBuffer, index);
         }
         
         public virtual float Sound_Buffer_GetVolume(int soundBuffer, int index)
@@ -50,8 +47,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetVolume", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.Sound_Buffer_GetVolume(soundBuffer, index)));
-            return returnValue;
+            return this.ocx.Sound_Buffer_GetVolume(soundBuffer, index);
         }
         
         public virtual void Sound_Buffer_3D_GetPosition_OutV3(int soundBuffer, int index)
@@ -78,8 +74,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_GetMetersPerDistanceUnit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.Sound_GetMetersPerDistanceUnit()));
-            return returnValue;
+            return this.ocx.Sound_GetMetersPerDistanceUnit();
         }
         
         public virtual int Sound_Buffer_GetNumberOfChannels(int soundBuffer)
@@ -88,8 +83,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetNumberOfChannels", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_GetNumberOfChannels(soundBuffer);
-            return returnValue;
+            return this.ocx.Sound_Buffer_GetNumberOfChannels(soundBuffer);
         }
         
         public virtual int Sound_Buffer_GetNumberOfSamplesPerChannel(int soundBuffer)
@@ -98,8 +92,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetNumberOfSamplesPerChannel", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_GetNumberOfSamplesPerChannel(soundBuffer);
-            return returnValue;
+            return this.ocx.Sound_Buffer_GetNumberOfSamplesPerChannel(soundBuffer);
         }
         
         public virtual int Sound_Buffer_GetSamplesPerSecond(int soundBuffer)
@@ -108,8 +101,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetSamplesPerSecond", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_GetSamplesPerSecond(soundBuffer);
-            return returnValue;
+            return this.ocx.Sound_Buffer_GetSamplesPerSecond(soundBuffer);
         }
         
         public virtual int Sound_Buffer_CreateEmpty(int numberOfCopies, int createAs3DSound, int samplesPerSecond, int numberOfChannels, int numberOfSamplesPerChannel)
@@ -118,8 +110,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_CreateEmpty", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_CreateEmpty(numberOfCopies, createAs3DSound, samplesPerSecond, numberOfChannels, numberOfSamplesPerChannel);
-            return returnValue;
+            return this.ocx.Sound_Buffer_CreateEmpty(numberOfCopies, createAs3DSound, samplesPerSecond, numberOfChannels, numberOfSamplesPerChannel);
         }
         
         public virtual int Sound_Buffer_Editable_Update(int soundBuffer)
@@ -128,8 +119,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_Editable_Update", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_Editable_Update(soundBuffer);
-            return returnValue;
+            return this.ocx.Sound_Buffer_Editable_Update(soundBuffer);
         }
         
         public virtual void Sound_Buffer_Editable_SetSample(int soundBuffer, int time, int channel, float newValue)
@@ -147,8 +137,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_Editable_GetSample", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.Sound_Buffer_Editable_GetSample(soundBuffer, time, channel)));
-            return returnValue;
+            return this.ocx.Sound_Buffer_Editable_GetSample(soundBuffer, time, channel);
         }
         
         public virtual int Windows_GetCursorPos_X()
@@ -157,8 +146,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Windows_GetCursorPos_X", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Windows_GetCursorPos_X();
-            return returnValue;
+            return this.ocx.Windows_GetCursorPos_X();
         }
         
         public virtual int Windows_GetCursorPos_Y()
@@ -167,8 +155,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Windows_GetCursorPos_Y", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Windows_GetCursorPos_Y();
-            return returnValue;
+            return this.ocx.Windows_GetCursorPos_Y();
         }
         
         public virtual void Windows_SetCursorPos(int x, int y)
@@ -186,8 +173,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BoneFrame_CreateEmpty", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.BoneFrame_CreateEmpty();
-            return returnValue;
+            return this.ocx.BoneFrame_CreateEmpty();
         }
         
         public virtual int BoneFrame_CreateFromDefaultPose(int model)
@@ -196,8 +182,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BoneFrame_CreateFromDefaultPose", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.BoneFrame_CreateFromDefaultPose(model);
-            return returnValue;
+            return this.ocx.BoneFrame_CreateFromDefaultPose(model);
         }
         
         public virtual void BoneFrame_Delete(int boneFrame)
@@ -233,8 +218,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetShadowTransparency", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetShadowTransparency(lightSource)));
-            return returnValue;
+            return this.ocx.LightSource_GetShadowTransparency(lightSource);
         }
         
         public virtual void LightSource_SetResolutionGroup(int lightSource, int newValue)
@@ -252,8 +236,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetResolutionGroup", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_GetResolutionGroup(lightSource);
-            return returnValue;
+            return this.ocx.LightSource_GetResolutionGroup(lightSource);
         }
         
         public virtual void LightSource_SetDepthAtlasResolution(int newValue)
@@ -271,8 +254,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetDepthAtlasResolution", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_GetDepthAtlasResolution();
-            return returnValue;
+            return this.ocx.LightSource_GetDepthAtlasResolution();
         }
         
         public virtual int LightSource_Create_Sun_Shadowcasting_SingleLayer(float pos_X, float pos_Y, float pos_Z, float dir_X, float dir_Y, float dir_Z, float up_X, float up_Y, float up_Z, float nearClip, float farClip, float red, float green, float blue, float halfWidth, float halfHeight, float shadowTransparency, int resolutionGroup, float outsideIntensity, float fadeSize)
@@ -281,8 +263,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Sun_Shadowcasting_SingleLayer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_Create_Sun_Shadowcasting_SingleLayer(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, nearClip, farClip, red, green, blue, halfWidth, halfHeight, shadowTransparency, resolutionGroup, outsideIntensity, fadeSize);
-            return returnValue;
+            return this.ocx.LightSource_Create_Sun_Shadowcasting_SingleLayer(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, nearClip, farClip, red, green, blue, halfWidth, halfHeight, shadowTransparency, resolutionGroup, outsideIntensity, fadeSize);
         }
         
         public virtual void LightSource_SetOutsideIntensity(int lightSource, float newValue)
@@ -300,8 +281,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetOutsideIntensity", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetOutsideIntensity(lightSource)));
-            return returnValue;
+            return this.ocx.LightSource_GetOutsideIntensity(lightSource);
         }
         
         public virtual void LightSource_SetFadeSize(int lightSource, float newValue)
@@ -319,8 +299,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetFadeSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetFadeSize(lightSource)));
-            return returnValue;
+            return this.ocx.LightSource_GetFadeSize(lightSource);
         }
         
         public virtual void LightSource_SetEnabled(int lightSource, int enabled)
@@ -338,8 +317,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetEnabled", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_GetEnabled(lightSource);
-            return returnValue;
+            return this.ocx.LightSource_GetEnabled(lightSource);
         }
         
         public virtual int CPUSurface_CreateFixed(int newWidth, int newHeight, float red, float green, float blue, float alpha)
@@ -348,8 +326,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_CreateFixed", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.CPUSurface_CreateFixed(newWidth, newHeight, red, green, blue, alpha);
-            return returnValue;
+            return this.ocx.CPUSurface_CreateFixed(newWidth, newHeight, red, green, blue, alpha);
         }
         
         public virtual void CPUSurface_Delete(int cPUSurface)
@@ -367,8 +344,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_GetWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.CPUSurface_GetWidth(cPUSurface);
-            return returnValue;
+            return this.ocx.CPUSurface_GetWidth(cPUSurface);
         }
         
         public virtual int CPUSurface_GetHeight(int cPUSurface)
@@ -377,8 +353,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CPUSurface_GetHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.CPUSurface_GetHeight(cPUSurface);
-            return returnValue;
+            return this.ocx.CPUSurface_GetHeight(cPUSurface);
         }
         
         public virtual void CPUSurface_GetPixelColor_Clamped_OutV4(int cPUSurface, int x, int y)
@@ -441,8 +416,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_LoadFromFile_InSB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.Sound_Buffer_LoadFromFile_InSB(numberOfCopies, loadAs3DSound, loadAsEditable);
-            return returnValue;
+            return this.ocx.Sound_Buffer_LoadFromFile_InSB(numberOfCopies, loadAs3DSound, loadAsEditable);
         }
         
         public virtual void Sound_Buffer_Editable_SaveToFile_InSB(int soundBuffer)
@@ -523,8 +497,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Point_Shadowless", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_Create_Point_Shadowless(pos_X, pos_Y, pos_Z, radius, r, g, b);
-            return returnValue;
+            return this.ocx.LightSource_Create_Point_Shadowless(pos_X, pos_Y, pos_Z, radius, r, g, b);
         }
         
         public virtual int LightSource_Create_Sun_Shadowless(float dir_X, float dir_Y, float dir_Z, float r, float g, float b)
@@ -533,8 +506,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Sun_Shadowless", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_Create_Sun_Shadowless(dir_X, dir_Y, dir_Z, r, g, b);
-            return returnValue;
+            return this.ocx.LightSource_Create_Sun_Shadowless(dir_X, dir_Y, dir_Z, r, g, b);
         }
         
         public virtual int LightSource_Create_Spotlight_RoundAndSoft_Shadowless(float pos_X, float pos_Y, float pos_Z, float dir_X, float dir_Y, float dir_Z, float up_X, float up_Y, float up_Z, float radius, float r, float g, float b, float widthSlope, float heightSlope)
@@ -543,8 +515,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Spotlight_RoundAndSoft_Shadowless", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.LightSource_Create_Spotlight_RoundAndSoft_Shadowless(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, radius, r, g, b, widthSlope, heightSlope);
-            return returnValue;
+            return this.ocx.LightSource_Create_Spotlight_RoundAndSoft_Shadowless(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, radius, r, g, b, widthSlope, heightSlope);
         }
         
         public virtual void LightSource_Delete(int lightSource)
@@ -571,8 +542,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetRadius", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetRadius(lightSource)));
-            return returnValue;
+            return this.ocx.LightSource_GetRadius(lightSource);
         }
         
         public virtual void LightSource_SetNearClip(int lightSource, float newValue)
@@ -590,8 +560,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetNearClip", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetNearClip(lightSource)));
-            return returnValue;
+            return this.ocx.LightSource_GetNearClip(lightSource);
         }
         
         public virtual void LightSource_SetWidthSlope(int lightSource, float newValue)
@@ -609,8 +578,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetWidthSlope", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetWidthSlope(lightSource)));
-            return returnValue;
+            return this.ocx.LightSource_GetWidthSlope(lightSource);
         }
         
         public virtual void LightSource_SetHeightSlope(int lightSource, float newValue)
@@ -628,8 +596,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_GetHeightSlope", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float returnValue = ((float)(this.ocx.LightSource_GetHeightSlope(lightSource)));
-            return returnValue;
+            return this.ocx.LightSource_GetHeightSlope(lightSource);
         }
         
         public virtual void LightSource_SetColor(int lightSource, float r, float g, float b)

@@ -1,11 +1,9 @@
 namespace AxQuareVik
 {
     using System.Windows.Forms;
-    using System.Windows.Forms.Design;
 
     public partial class AxMELROVEL : AxHost
     {
-        // Model_Bone_GetYAxis_OutV3
         public virtual void Model_Bone_GetYAxis_OutV3(int model, int boneIndex)
         {
             if (ocx == null)
@@ -15,7 +13,6 @@ namespace AxQuareVik
             this.ocx.Model_Bone_GetYAxis_OutV3(model, boneIndex);
         }
 
-        // Model_Bone_SetZAxis
         public virtual void Model_Bone_SetZAxis(int model, int boneIndex, float x, float y, float z)
         {
             if (ocx == null)
@@ -25,7 +22,6 @@ namespace AxQuareVik
             this.ocx.Model_Bone_SetZAxis(model, boneIndex, x, y, z);
         }
 
-        // Model_Bone_GetZAxis_OutV3
         public virtual void Model_Bone_GetZAxis_OutV3(int model, int boneIndex)
         {
             if (ocx == null)
@@ -35,7 +31,6 @@ namespace AxQuareVik
             this.ocx.Model_Bone_GetZAxis_OutV3(model, boneIndex);
         }
 
-        // Model_Bone_Delete
         public virtual void Model_Bone_Delete(int model, int boneIndex)
         {
             if (ocx == null)
@@ -45,7 +40,6 @@ namespace AxQuareVik
             this.ocx.Model_Bone_Delete(model, boneIndex);
         }
 
-        // Model_Bone_Delete_PreserveOrder
         public virtual void Model_Bone_Delete_PreserveOrder(int model, int boneIndex)
         {
             if (ocx == null)
@@ -55,7 +49,6 @@ namespace AxQuareVik
             this.ocx.Model_Bone_Delete_PreserveOrder(model, boneIndex);
         }
 
-        // Model_Part_Vertice_SetBoneData
         public virtual void Model_Part_Vertice_SetBoneData(int model, int partIndex, int triangleIndex, int verticeIndex, float x, float y, float z
             , float w)
         {
@@ -67,7 +60,6 @@ namespace AxQuareVik
                 , w);
         }
 
-        // Model_Part_Vertice_GetBoneData_OutV4
         public virtual void Model_Part_Vertice_GetBoneData_OutV4(int model, int partIndex, int triangleIndex, int verticeIndex)
         {
             if (ocx == null)
@@ -77,29 +69,24 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_GetBoneData_OutV4(model, partIndex, triangleIndex, verticeIndex);
         }
 
-        // Model_GetBoundingSphereRadius
         public virtual float Model_GetBoundingSphereRadius(int model)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_GetBoundingSphereRadius", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _ModelGetBoundingSphereRadius = (float)this.ocx.Model_GetBoundingSphereRadius(model);
-            return _ModelGetBoundingSphereRadius;
+            return this.ocx.Model_GetBoundingSphereRadius(model);
         }
 
-        // Model_GetBoundMultiplier
         public virtual float Model_GetBoundMultiplier(int model)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_GetBoundMultiplier", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _ModelGetBoundMultiplier = (float)this.ocx.Model_GetBoundMultiplier(model);
-            return _ModelGetBoundMultiplier;
+            return this.ocx.Model_GetBoundMultiplier(model);
         }
 
-        // Model_SetBoundMultiplier
         public virtual void Model_SetBoundMultiplier(int model, float multiplier)
         {
             if (ocx == null)
@@ -109,7 +96,6 @@ namespace AxQuareVik
             this.ocx.Model_SetBoundMultiplier(model, multiplier);
         }
 
-        // Model_GetBoundingBoxMinimum_OutV3
         public virtual void Model_GetBoundingBoxMinimum_OutV3(int model)
         {
             if (ocx == null)
@@ -119,7 +105,6 @@ namespace AxQuareVik
             this.ocx.Model_GetBoundingBoxMinimum_OutV3(model);
         }
 
-        // Model_GetBoundingBoxMaximum_OutV3
         public virtual void Model_GetBoundingBoxMaximum_OutV3(int model)
         {
             if (ocx == null)
@@ -129,7 +114,6 @@ namespace AxQuareVik
             this.ocx.Model_GetBoundingBoxMaximum_OutV3(model);
         }
 
-        // Model_Bone_SetUserData
         public virtual void Model_Bone_SetUserData(int model, int boneIndex, float x, float y, float z)
         {
             if (ocx == null)
@@ -139,7 +123,6 @@ namespace AxQuareVik
             this.ocx.Model_Bone_SetUserData(model, boneIndex, x, y, z);
         }
 
-        // Model_Bone_GetUserData_OutV3
         public virtual void Model_Bone_GetUserData_OutV3(int model, int boneIndex)
         {
             if (ocx == null)
@@ -149,18 +132,15 @@ namespace AxQuareVik
             this.ocx.Model_Bone_GetUserData_OutV3(model, boneIndex);
         }
 
-        // Model_Shape_Create_InSB
         public virtual int Model_Shape_Create_InSB(int model, int shapeType)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Shape_Create_InSB", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelShapeCreateInSB = this.ocx.Model_Shape_Create_InSB(model, shapeType);
-            return _ModelShapeCreateInSB;
+            return this.ocx.Model_Shape_Create_InSB(model, shapeType);
         }
 
-        // Model_Shape_GetName_OutSB
         public virtual void Model_Shape_GetName_OutSB(int model, int shapeIndex)
         {
             if (ocx == null)
@@ -170,7 +150,6 @@ namespace AxQuareVik
             this.ocx.Model_Shape_GetName_OutSB(model, shapeIndex);
         }
 
-        // Model_Shape_SetName_InSB
         public virtual void Model_Shape_SetName_InSB(int model, int shapeIndex)
         {
             if (ocx == null)
@@ -180,7 +159,6 @@ namespace AxQuareVik
             this.ocx.Model_Shape_SetName_InSB(model, shapeIndex);
         }
 
-        // Model_Shape_Delete
         public virtual void Model_Shape_Delete(int model, int shapeIndex)
         {
             if (ocx == null)
@@ -190,7 +168,6 @@ namespace AxQuareVik
             this.ocx.Model_Shape_Delete(model, shapeIndex);
         }
 
-        // Model_Shape_Delete_PreserveOrder
         public virtual void Model_Shape_Delete_PreserveOrder(int model, int shapeIndex)
         {
             if (ocx == null)
@@ -200,18 +177,15 @@ namespace AxQuareVik
             this.ocx.Model_Shape_Delete_PreserveOrder(model, shapeIndex);
         }
 
-        // Model_GetNumberOfShapes
         public virtual int Model_GetNumberOfShapes(int model)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_GetNumberOfShapes", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelGetNumberOfShapes = this.ocx.Model_GetNumberOfShapes(model);
-            return _ModelGetNumberOfShapes;
+            return this.ocx.Model_GetNumberOfShapes(model);
         }
 
-        // Model_Shape_SetPos
         public virtual void Model_Shape_SetPos(int model, int shapeIndex, float x, float y, float z)
         {
             if (ocx == null)
@@ -221,7 +195,6 @@ namespace AxQuareVik
             this.ocx.Model_Shape_SetPos(model, shapeIndex, x, y, z);
         }
 
-        // Model_Shape_GetPos_OutV3
         public virtual void Model_Shape_GetPos_OutV3(int model, int shapeIndex)
         {
             if (ocx == null)
@@ -231,7 +204,6 @@ namespace AxQuareVik
             this.ocx.Model_Shape_GetPos_OutV3(model, shapeIndex);
         }
 
-        // Model_Shape_SetXAxis
         public virtual void Model_Shape_SetXAxis(int model, int shapeIndex, float x, float y, float z)
         {
             if (ocx == null)
@@ -241,7 +213,6 @@ namespace AxQuareVik
             this.ocx.Model_Shape_SetXAxis(model, shapeIndex, x, y, z);
         }
 
-        // Model_Shape_GetXAxis_OutV3
         public virtual void Model_Shape_GetXAxis_OutV3(int model, int shapeIndex)
         {
             if (ocx == null)
@@ -251,7 +222,6 @@ namespace AxQuareVik
             this.ocx.Model_Shape_GetXAxis_OutV3(model, shapeIndex);
         }
 
-        // Model_Part_SwapRenderingOrder
         public virtual void Model_Part_SwapRenderingOrder(int model, int partIndexA, int partIndexB)
         {
             if (ocx == null)
@@ -261,7 +231,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_SwapRenderingOrder(model, partIndexA, partIndexB);
         }
 
-        // Model_Part_DeleteTriangle
         public virtual void Model_Part_DeleteTriangle(int model, int partIndex, int triangleIndex)
         {
             if (ocx == null)
@@ -271,7 +240,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_DeleteTriangle(model, partIndex, triangleIndex);
         }
 
-        // Model_Part_DeleteTriangle_PreserveOrder
         public virtual void Model_Part_DeleteTriangle_PreserveOrder(int model, int partIndex, int triangleIndex)
         {
             if (ocx == null)
@@ -281,7 +249,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_DeleteTriangle_PreserveOrder(model, partIndex, triangleIndex);
         }
 
-        // Model_Part_SwapTriangleRenderingOrder
         public virtual void Model_Part_SwapTriangleRenderingOrder(int model, int partIndex, int triangleIndexA, int triangleIndexB)
         {
             if (ocx == null)
@@ -291,7 +258,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_SwapTriangleRenderingOrder(model, partIndex, triangleIndexA, triangleIndexB);
         }
 
-        // Model_Part_Vertice_SetSelected
         public virtual void Model_Part_Vertice_SetSelected(int model, int partIndex, int triangleIndex, int verticeIndex, float selected)
         {
             if (ocx == null)
@@ -301,40 +267,33 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_SetSelected(model, partIndex, triangleIndex, verticeIndex, selected);
         }
 
-        // Model_Part_Vertice_GetSelected
         public virtual float Model_Part_Vertice_GetSelected(int model, int partIndex, int triangleIndex, int verticeIndex)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Part_Vertice_GetSelected", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _ModelPartVerticeGetSelected = (float)this.ocx.Model_Part_Vertice_GetSelected(model, partIndex, triangleIndex, verticeIndex);
-            return _ModelPartVerticeGetSelected;
+            return this.ocx.Model_Part_Vertice_GetSelected(model, partIndex, triangleIndex, verticeIndex);
         }
 
-        // Model_CreateCopy
         public virtual int Model_CreateCopy(int model)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_CreateCopy", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelCreateCopy = this.ocx.Model_CreateCopy(model);
-            return _ModelCreateCopy;
+            return this.ocx.Model_CreateCopy(model);
         }
 
-        // Model_Part_Triangle_CreateCopy
         public virtual int Model_Part_Triangle_CreateCopy(int sourceModel, int sourcePartIndex, int sourceTriangleIndex, int destModel, int destPartIndex)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Part_Triangle_CreateCopy", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _Model_Part_Triangle_CreateCopy = this.ocx.Model_Part_Triangle_CreateCopy(sourceModel, sourcePartIndex, sourceTriangleIndex, destModel, destPartIndex);
-            return _Model_Part_Triangle_CreateCopy;
+            return this.ocx.Model_Part_Triangle_CreateCopy(sourceModel, sourcePartIndex, sourceTriangleIndex, destModel, destPartIndex);
         }
 
-        // Model_Part_Triangle_Flip
         public virtual void Model_Part_Triangle_Flip(int model, int partIndex, int triangleIndex)
         {
             if (ocx == null)
@@ -344,7 +303,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_Triangle_Flip(model, partIndex, triangleIndex);
         }
 
-        // Model_Part_SetTextureOverride
         public virtual void Model_Part_SetTextureOverride(int model, int partIndex, int textureChannel, int overrideChannel)
         {
             if (ocx == null)
@@ -354,18 +312,15 @@ namespace AxQuareVik
             this.ocx.Model_Part_SetTextureOverride(model, partIndex, textureChannel, overrideChannel);
         }
 
-        // Model_Part_GetTextureOverride
         public virtual int Model_Part_GetTextureOverride(int model, int partIndex, int textureChannel)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Part_GetTextureOverride", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _Model_Part_GetTextureOverride = this.ocx.Model_Part_GetTextureOverride(model, partIndex, textureChannel);
-            return _Model_Part_GetTextureOverride;
+            return this.ocx.Model_Part_GetTextureOverride(model, partIndex, textureChannel);
         }
 
-        // Model_SetCullingUsingName_InSB
         public virtual void Model_SetCullingUsingName_InSB(int model)
         {
             if (ocx == null)
@@ -375,7 +330,6 @@ namespace AxQuareVik
             this.ocx.Model_SetCullingUsingName_InSB(model);
         }
 
-        // Model_GetCullingName_OutSB
         public virtual void Model_GetCullingName_OutSB(int model)
         {
             if (ocx == null)
@@ -385,7 +339,6 @@ namespace AxQuareVik
             this.ocx.Model_GetCullingName_OutSB(model);
         }
 
-        // Model_Part_SetMinDetailLevel
         public virtual void Model_Part_SetMinDetailLevel(int model, int partIndex, int detailLevel)
         {
             if (ocx == null)
@@ -395,18 +348,15 @@ namespace AxQuareVik
             this.ocx.Model_Part_SetMinDetailLevel(model, partIndex, detailLevel);
         }
 
-        // Model_Part_GetMinDetailLevel
         public virtual int Model_Part_GetMinDetailLevel(int model, int partIndex)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Part_GetMinDetailLevel", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _Model_Part_GetMinDetailLevel = this.ocx.Model_Part_GetMinDetailLevel(model, partIndex);
-            return _Model_Part_GetMinDetailLevel;
+            return this.ocx.Model_Part_GetMinDetailLevel(model, partIndex);
         }
 
-        // Model_Part_SetMaxDetailLevel
         public virtual void Model_Part_SetMaxDetailLevel(int model, int partIndex, int detailLevel)
         {
             if (ocx == null)
@@ -416,18 +366,15 @@ namespace AxQuareVik
             this.ocx.Model_Part_SetMaxDetailLevel(model, partIndex, detailLevel);
         }
 
-        // Model_Part_GetMaxDetailLevel
         public virtual int Model_Part_GetMaxDetailLevel(int model, int partIndex)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Part_GetMaxDetailLevel", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _Model_Part_GetMaxDetailLevel = this.ocx.Model_Part_GetMaxDetailLevel(model, partIndex);
-            return _Model_Part_GetMaxDetailLevel;
+            return this.ocx.Model_Part_GetMaxDetailLevel(model, partIndex);
         }
 
-        // Model_CopyAllParts
         public virtual void Model_CopyAllParts(int sourceModel, int destModel)
         {
             if (ocx == null)
@@ -437,29 +384,24 @@ namespace AxQuareVik
             this.ocx.Model_CopyAllParts(sourceModel, destModel);
         }
 
-        // Model_GetNumberOfBones
         public virtual int Model_GetNumberOfBones(int model)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_GetNumberOfBones", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelGetNumberOfBones = this.ocx.Model_GetNumberOfBones(model);
-            return _ModelGetNumberOfBones;
+            return this.ocx.Model_GetNumberOfBones(model);
         }
 
-        // Model_Bone_Create_InSB
         public virtual int Model_Bone_Create_InSB(int model)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Bone_Create_InSB", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelBoneCreateInSB = this.ocx.Model_Bone_Create_InSB(model);
-            return _ModelBoneCreateInSB;
+            return this.ocx.Model_Bone_Create_InSB(model);
         }
 
-        // Model_Bone_GetName_OutSB
         public virtual void Model_Bone_GetName_OutSB(int model, int boneIndex)
         {
             if (ocx == null)
@@ -469,7 +411,6 @@ namespace AxQuareVik
             this.ocx.Model_Bone_GetName_OutSB(model, boneIndex);
         }
 
-        // Model_Bone_SetName_InSB
         public virtual void Model_Bone_SetName_InSB(int model, int boneIndex)
         {
             if (ocx == null)
@@ -479,7 +420,6 @@ namespace AxQuareVik
             this.ocx.Model_Bone_SetName_InSB(model, boneIndex);
         }
 
-        // Model_Bone_SwapHierarchyOrder
         public virtual void Model_Bone_SwapHierarchyOrder(int model, int boneIndexA, int boneIndexB)
         {
             if (ocx == null)
@@ -489,7 +429,6 @@ namespace AxQuareVik
             this.ocx.Model_Bone_SwapHierarchyOrder(model, boneIndexA, boneIndexB);
         }
 
-        // Model_Bone_SetParentIndex
         public virtual void Model_Bone_SetParentIndex(int model, int boneIndex, int parentIndex)
         {
             if (ocx == null)
@@ -499,18 +438,15 @@ namespace AxQuareVik
             this.ocx.Model_Bone_SetParentIndex(model, boneIndex, parentIndex);
         }
 
-        // Model_Bone_GetParentIndex
         public virtual int Model_Bone_GetParentIndex(int model, int boneIndex)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Bone_GetParentIndex", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelBoneGetParentIndex = this.ocx.Model_Bone_GetParentIndex(model, boneIndex);
-            return _ModelBoneGetParentIndex;
+            return this.ocx.Model_Bone_GetParentIndex(model, boneIndex);
         }
 
-        // Model_Bone_SetLength
         public virtual void Model_Bone_SetLength(int model, int boneIndex, float length)
         {
             if (ocx == null)
@@ -520,18 +456,15 @@ namespace AxQuareVik
             this.ocx.Model_Bone_SetLength(model, boneIndex, length);
         }
 
-        // Model_Bone_GetLength
         public virtual float Model_Bone_GetLength(int model, int boneIndex)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Bone_GetLength", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _ModelBoneGetLength = (float)this.ocx.Model_Bone_GetLength(model, boneIndex);
-            return _ModelBoneGetLength;
+            return this.ocx.Model_Bone_GetLength(model, boneIndex);
         }
 
-        // Model_Bone_SetObjectSpacePos
         public virtual void Model_Bone_SetObjectSpacePos(int model, int boneIndex, float x, float y, float z)
         {
             if (ocx == null)
@@ -541,18 +474,15 @@ namespace AxQuareVik
             this.ocx.Model_Bone_SetObjectSpacePos(model, boneIndex, x, y, z);
         }
 
-        // Model_GetNumberOfParts
         public virtual int Model_GetNumberOfParts(int model)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_GetNumberOfParts", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelGetNumberOfParts = this.ocx.Model_GetNumberOfParts(model);
-            return _ModelGetNumberOfParts;
+            return this.ocx.Model_GetNumberOfParts(model);
         }
 
-        // Model_Part_GetName_OutSB
         public virtual void Model_Part_GetName_OutSB(int model, int partIndex)
         {
             if (ocx == null)
@@ -562,7 +492,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_GetName_OutSB(model, partIndex);
         }
 
-        // Model_Part_SetName_InSB
         public virtual void Model_Part_SetName_InSB(int model, int partIndex)
         {
             if (ocx == null)
@@ -572,29 +501,24 @@ namespace AxQuareVik
             this.ocx.Model_Part_SetName_InSB(model, partIndex);
         }
 
-        // Model_Part_InsertTriangle
         public virtual int Model_Part_InsertTriangle(int model, int partIndex)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Part_InsertTriangle", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelPartInsertTriangle = this.ocx.Model_Part_InsertTriangle(model, partIndex);
-            return _ModelPartInsertTriangle;
+            return this.ocx.Model_Part_InsertTriangle(model, partIndex);
         }
 
-        // Model_Part_GetTriangleCount
         public virtual int Model_Part_GetTriangleCount(int model, int partIndex)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_Part_GetTriangleCount", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelPartGetTriangleCount = this.ocx.Model_Part_GetTriangleCount(model, partIndex);
-            return _ModelPartGetTriangleCount;
+            return this.ocx.Model_Part_GetTriangleCount(model, partIndex);
         }
 
-        // Model_Part_Vertice_SetPos
         public virtual void Model_Part_Vertice_SetPos(int model, int partIndex, int triangleIndex, int verticeIndex, float x, float y, float z)
         {
             if (ocx == null)
@@ -604,7 +528,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_SetPos(model, partIndex, triangleIndex, verticeIndex, x, y, z);
         }
 
-        // Model_Part_Vertice_SetTexCoord
         public virtual void Model_Part_Vertice_SetTexCoord(int model, int partIndex, int triangleIndex, int verticeIndex, float u1, float v1, float u2, float v2)
         {
             if (ocx == null)
@@ -614,7 +537,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_SetTexCoord(model, partIndex, triangleIndex, verticeIndex, u1, v1, u2, v2);
         }
 
-        // Model_Part_Vertice_SetColor
         public virtual void Model_Part_Vertice_SetColor(int model, int partIndex, int triangleIndex, int verticeIndex, float red, float green, float blue, float alpha)
         {
             if (ocx == null)
@@ -624,7 +546,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_SetColor(model, partIndex, triangleIndex, verticeIndex, red, green, blue, alpha);
         }
 
-        // Model_Part_Vertice_SetNormal
         public virtual void Model_Part_Vertice_SetNormal(int model, int partIndex, int triangleIndex, int verticeIndex, float x, float y, float z)
         {
             if (ocx == null)
@@ -634,7 +555,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_SetNormal(model, partIndex, triangleIndex, verticeIndex, x, y, z);
         }
 
-        // Model_Part_Vertice_SetA
         public virtual void Model_Part_Vertice_SetA(int model, int partIndex, int triangleIndex, int verticeIndex, float x, float y, float z, float w)
         {
             if (ocx == null)
@@ -645,7 +565,6 @@ namespace AxQuareVik
                 , w);
         }
 
-        // Model_Part_Vertice_SetB
         public virtual void Model_Part_Vertice_SetB(int model, int partIndex, int triangleIndex, int verticeIndex, float x, float y, float z, float w)
         {
             if (ocx == null)
@@ -656,7 +575,6 @@ namespace AxQuareVik
                 , w);
         }
 
-        // Model_Part_Vertice_GetPos_OutV3
         public virtual void Model_Part_Vertice_GetPos_OutV3(int model, int partIndex, int triangleIndex, int verticeIndex)
         {
             if (ocx == null)
@@ -666,7 +584,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_GetPos_OutV3(model, partIndex, triangleIndex, verticeIndex);
         }
 
-        // Model_Part_Vertice_GetTexCoord_OutV4
         public virtual void Model_Part_Vertice_GetTexCoord_OutV4(int model, int partIndex, int triangleIndex, int verticeIndex)
         {
             if (ocx == null)
@@ -676,7 +593,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_GetTexCoord_OutV4(model, partIndex, triangleIndex, verticeIndex);
         }
 
-        // Model_Part_Vertice_GetColor_OutV4
         public virtual void Model_Part_Vertice_GetColor_OutV4(int model, int partIndex, int triangleIndex, int verticeIndex)
         {
             if (ocx == null)
@@ -686,7 +602,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_GetColor_OutV4(model, partIndex, triangleIndex, verticeIndex);
         }
 
-        // Model_Part_Vertice_GetNormal_OutV3
         public virtual void Model_Part_Vertice_GetNormal_OutV3(int model, int partIndex, int triangleIndex, int verticeIndex)
         {
             if (ocx == null)
@@ -696,7 +611,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_GetNormal_OutV3(model, partIndex, triangleIndex, verticeIndex);
         }
 
-        // Model_Part_Vertice_GetA_OutV4
         public virtual void Model_Part_Vertice_GetA_OutV4(int model, int partIndex, int triangleIndex, int verticeIndex)
         {
             if (ocx == null)
@@ -706,7 +620,6 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_GetA_OutV4(model, partIndex, triangleIndex, verticeIndex);
         }
 
-        // Model_Part_Vertice_GetB_OutV4
         public virtual void Model_Part_Vertice_GetB_OutV4(int model, int partIndex, int triangleIndex, int verticeIndex)
         {
             if (ocx == null)
@@ -716,29 +629,24 @@ namespace AxQuareVik
             this.ocx.Model_Part_Vertice_GetB_OutV4(model, partIndex, triangleIndex, verticeIndex);
         }
 
-        // Model_LoadFromFile_InSB
         public virtual int Model_LoadFromFile_InSB()
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_LoadFromFile_InSB", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelLoadFromFileInSB = this.ocx.Model_LoadFromFile_InSB();
-            return _ModelLoadFromFileInSB;
+            return this.ocx.Model_LoadFromFile_InSB();
         }
 
-        // Model_SaveToFile_InSB
         public virtual int Model_SaveToFile_InSB(int model)
         {
             if (ocx == null)
             {
                 throw new AxHost.InvalidActiveXStateException("Model_SaveToFile_InSB", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _ModelSaveToFileInSB = this.ocx.Model_SaveToFile_InSB(model);
-            return _ModelSaveToFileInSB;
+            return this.ocx.Model_SaveToFile_InSB(model);
         }
 
-        // Model_Part_SetTexture_ByName_InSB
         public virtual void Model_Part_SetTexture_ByName_InSB(int model, int partIndex, int textureChannel)
         {
             if (ocx == null)

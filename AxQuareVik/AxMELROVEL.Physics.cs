@@ -26,8 +26,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetUserData", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.RigidBody_GetUserData(rigidBody, index);
-            return _retval;
+            return this.ocx.RigidBody_GetUserData(rigidBody, index);
         }
         
         public virtual void RigidBody_SetRestitution(int rigidBody, float restitution)
@@ -45,8 +44,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetRestitution", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = ((float)(this.ocx.RigidBody_GetRestitution(rigidBody)));
-            return _retval;
+            return this.ocx.RigidBody_GetRestitution(rigidBody);
         }
         
         public virtual int RigidBody_GetFirstIntersection_Out2V3(float start_X, float start_Y, float start_Z, float end_X, float end_Y, float end_Z, int rigidBody)
@@ -55,8 +53,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetFirstIntersection_Out2V3", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.RigidBody_GetFirstIntersection_Out2V3(start_X, start_Y, start_Z, end_X, end_Y, end_Z, rigidBody);
-            return _retval;
+            return this.ocx.RigidBody_GetFirstIntersection_Out2V3(start_X, start_Y, start_Z, end_X, end_Y, end_Z, rigidBody);
         }
         
         public virtual int Constraint_IsEnabled(int constraint)
@@ -65,8 +62,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Constraint_IsEnabled", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Constraint_IsEnabled(constraint);
-            return _retval;
+            return this.ocx.Constraint_IsEnabled(constraint);
         }
         
         public virtual void Constraint_Hinge_Motor_Enable(int constraint, int enabled)
@@ -84,8 +80,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Constraint_Hinge_Motor_IsEnabled", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Constraint_Hinge_Motor_IsEnabled(constraint);
-            return _retval;
+            return this.ocx.Constraint_Hinge_Motor_IsEnabled(constraint);
         }
         
         public virtual void Constraint_Hinge_Motor_Control(int constraint, int enabled, float targetVelocity, float maxImpulse)
@@ -103,8 +98,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Constraint_GetRigidBodyA", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Constraint_GetRigidBodyA(constraint);
-            return _retval;
+            return this.ocx.Constraint_GetRigidBodyA(constraint);
         }
         
         public virtual int Constraint_GetRigidBodyB(int constraint)
@@ -113,8 +107,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Constraint_GetRigidBodyB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Constraint_GetRigidBodyB(constraint);
-            return _retval;
+            return this.ocx.Constraint_GetRigidBodyB(constraint);
         }
         
         public virtual void RigidBody_Delete(int rigidBody)
@@ -132,8 +125,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_Create_Static", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.RigidBody_Create_Static(collisionShape, pos_X, pos_Y, pos_Z, xAxis_X, xAxis_Y, xAxis_Z, yAxis_X, yAxis_Y, yAxis_Z);
-            return _retval;
+            return this.ocx.RigidBody_Create_Static(collisionShape, pos_X, pos_Y, pos_Z, xAxis_X, xAxis_Y, xAxis_Z, yAxis_X, yAxis_Y, yAxis_Z);
         }
         
         public virtual int RigidBody_Create_Dynamic(int collisionShape, float mass, float pos_X, float pos_Y, float pos_Z, float xAxis_X, float xAxis_Y, float xAxis_Z, float yAxis_X, float yAxis_Y, float yAxis_Z)
@@ -142,8 +134,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_Create_Dynamic", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.RigidBody_Create_Dynamic(collisionShape, mass, pos_X, pos_Y, pos_Z, xAxis_X, xAxis_Y, xAxis_Z, yAxis_X, yAxis_Y, yAxis_Z);
-            return _retval;
+            return this.ocx.RigidBody_Create_Dynamic(collisionShape, mass, pos_X, pos_Y, pos_Z, xAxis_X, xAxis_Y, xAxis_Z, yAxis_X, yAxis_Y, yAxis_Z);
         }
         
         public virtual void RigidBody_GetTransformation_OutM4(int rigidBody)
@@ -188,8 +179,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetLinearSleepingThreshold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = ((float)(this.ocx.RigidBody_GetLinearSleepingThreshold(rigidBody)));
-            return _retval;
+            return this.ocx.RigidBody_GetLinearSleepingThreshold(rigidBody);
         }
         
         public virtual float RigidBody_GetAngularSleepingThreshold(int rigidBody)
@@ -198,8 +188,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetAngularSleepingThreshold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = ((float)(this.ocx.RigidBody_GetAngularSleepingThreshold(rigidBody)));
-            return _retval;
+            return this.ocx.RigidBody_GetAngularSleepingThreshold(rigidBody);
         }
         
         public virtual int RigidBody_GetActivationState(int rigidBody)
@@ -208,8 +197,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetActivationState", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.RigidBody_GetActivationState(rigidBody);
-            return _retval;
+            return this.ocx.RigidBody_GetActivationState(rigidBody);
         }
         
         public virtual void RigidBody_GetBoundingBoxMinimum_OutV3(int rigidBody)
@@ -308,8 +296,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetLinearDamping", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = ((float)(this.ocx.RigidBody_GetLinearDamping(rigidBody)));
-            return _retval;
+            return this.ocx.RigidBody_GetLinearDamping(rigidBody);
         }
         
         public virtual float RigidBody_GetAngularDamping(int rigidBody)
@@ -318,8 +305,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RigidBody_GetAngularDamping", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = ((float)(this.ocx.RigidBody_GetAngularDamping(rigidBody)));
-            return _retval;
+            return this.ocx.RigidBody_GetAngularDamping(rigidBody);
         }
         
         public virtual void BoneFrame_SetPosition(int boneFrame, int boneIndex, float x, float y, float z)
@@ -481,8 +467,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Physics_GetDebugDrawRadius", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = ((float)(this.ocx.Physics_GetDebugDrawRadius()));
-            return _retval;
+            return this.ocx.Physics_GetDebugDrawRadius();
         }
         
         public virtual void Physics_LetInstancesFollowRigidBodies()
@@ -509,8 +494,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Physics_GetAllContactsFromLastStep_OutCB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Physics_GetAllContactsFromLastStep_OutCB(includeContactsFromSleepingBodies);
-            return _retval;
+            return this.ocx.Physics_GetAllContactsFromLastStep_OutCB(includeContactsFromSleepingBodies);
         }
         
         public virtual int Physics_GetAllPairSumContactsFromLastStep_OutCB(int includeContactsFromSleepingBodies)
@@ -519,8 +503,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Physics_GetAllPairSumContactsFromLastStep_OutCB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Physics_GetAllPairSumContactsFromLastStep_OutCB(includeContactsFromSleepingBodies);
-            return _retval;
+            return this.ocx.Physics_GetAllPairSumContactsFromLastStep_OutCB(includeContactsFromSleepingBodies);
         }
         
         public virtual void Constraint_Delete(int constraint)
@@ -538,8 +521,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Constraint_Create_PointToPoint_1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Constraint_Create_PointToPoint_1(rigidBody, point_X, point_Y, point_Z);
-            return _retval;
+            return this.ocx.Constraint_Create_PointToPoint_1(rigidBody, point_X, point_Y, point_Z);
         }
         
         public virtual int Constraint_Create_PointToPoint_2(int rigidBodyA, int rigidBodyB, float pointA_X, float pointA_Y, float pointA_Z, float pointB_X, float pointB_Y, float pointB_Z)
@@ -548,8 +530,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Constraint_Create_PointToPoint_2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Constraint_Create_PointToPoint_2(rigidBodyA, rigidBodyB, pointA_X, pointA_Y, pointA_Z, pointB_X, pointB_Y, pointB_Z);
-            return _retval;
+            return this.ocx.Constraint_Create_PointToPoint_2(rigidBodyA, rigidBodyB, pointA_X, pointA_Y, pointA_Z, pointB_X, pointB_Y, pointB_Z);
         }
         
         public virtual int Constraint_Create_Hinge_1(int rigidBody, float pivot_X, float pivot_Y, float pivot_Z, float axis_X, float axis_Y, float axis_Z)
@@ -558,8 +539,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Constraint_Create_Hinge_1", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Constraint_Create_Hinge_1(rigidBody, pivot_X, pivot_Y, pivot_Z, axis_X, axis_Y, axis_Z);
-            return _retval;
+            return this.ocx.Constraint_Create_Hinge_1(rigidBody, pivot_X, pivot_Y, pivot_Z, axis_X, axis_Y, axis_Z);
         }
         
         public virtual int Constraint_Create_Hinge_2(int rigidBodyA, int rigidBodyB, float pivotA_X, float pivotA_Y, float pivotA_Z, float pivotB_X, float pivotB_Y, float pivotB_Z, float axisA_X, float axisA_Y, float axisA_Z, float axisB_X, float axisB_Y, float axisB_Z)
@@ -568,8 +548,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Constraint_Create_Hinge_2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Constraint_Create_Hinge_2(rigidBodyA, rigidBodyB, pivotA_X, pivotA_Y, pivotA_Z, pivotB_X, pivotB_Y, pivotB_Z, axisA_X, axisA_Y, axisA_Z, axisB_X, axisB_Y, axisB_Z);
-            return _retval;
+            return this.ocx.Constraint_Create_Hinge_2(rigidBodyA, rigidBodyB, pivotA_X, pivotA_Y, pivotA_Z, pivotB_X, pivotB_Y, pivotB_Z, axisA_X, axisA_Y, axisA_Z, axisB_X, axisB_Y, axisB_Z);
         }
         
         public virtual void Constraint_SetEnabled(int constraint, int enabled)
@@ -614,8 +593,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_GetNumberOfCopies", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Sound_Buffer_GetNumberOfCopies(soundBuffer);
-            return _retval;
+            return this.ocx.Sound_Buffer_GetNumberOfCopies(soundBuffer);
         }
         
         public virtual int Sound_Buffer_Is3DSound(int soundBuffer)
@@ -624,8 +602,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_Is3DSound", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Sound_Buffer_Is3DSound(soundBuffer);
-            return _retval;
+            return this.ocx.Sound_Buffer_Is3DSound(soundBuffer);
         }
         
         public virtual int Sound_Buffer_IsEditable(int soundBuffer)
@@ -634,8 +611,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Sound_Buffer_IsEditable", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = this.ocx.Sound_Buffer_IsEditable(soundBuffer);
-            return _retval;
+            return this.ocx.Sound_Buffer_IsEditable(soundBuffer);
         }
     }
 }

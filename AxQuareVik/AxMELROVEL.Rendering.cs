@@ -29,9 +29,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Spotlight_Atlas_Shadowless", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.LightSource_Create_Spotlight_Atlas_Shadowless(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, radius, r, g, b, widthSlope, heightSlope, minU, maxU, minV, maxV);
-            return _retval;
+            return this.ocx.LightSource_Create_Spotlight_Atlas_Shadowless(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, radius, r, g, b, widthSlope, heightSlope, minU, maxU, minV, maxV);
         }
 
         public virtual void LightSource_ClearShadows()
@@ -49,9 +47,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Spotlight_RoundAndSoft_Shadowcasting", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.LightSource_Create_Spotlight_RoundAndSoft_Shadowcasting(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, radius, r, g, b, widthSlope, heightSlope, nearClip, shadowTransparency, resolutionGroup);
-            return _retval;
+            return this.ocx.LightSource_Create_Spotlight_RoundAndSoft_Shadowcasting(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, radius, r, g, b, widthSlope, heightSlope, nearClip, shadowTransparency, resolutionGroup);
         }
 
         public virtual int LightSource_Create_Spotlight_Atlas_Shadowcasting(float pos_X, float pos_Y, float pos_Z, float dir_X, float dir_Y, float dir_Z, float up_X, float up_Y, float up_Z, float radius, float r, float g, float b, float widthSlope, float heightSlope, float minU, float maxU, float minV, float maxV, float nearClip, float shadowTransparency, int resolutionGroup)
@@ -60,9 +56,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LightSource_Create_Spotlight_Atlas_Shadowcasting", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.LightSource_Create_Spotlight_Atlas_Shadowcasting(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, radius, r, g, b, widthSlope, heightSlope, minU, maxU, minV, maxV, nearClip, shadowTransparency, resolutionGroup);
-            return _retval;
+            return this.ocx.LightSource_Create_Spotlight_Atlas_Shadowcasting(pos_X, pos_Y, pos_Z, dir_X, dir_Y, dir_Z, up_X, up_Y, up_Z, radius, r, g, b, widthSlope, heightSlope, minU, maxU, minV, maxV, nearClip, shadowTransparency, resolutionGroup);
         }
 
         public virtual void Texture_GetFilename_OutSB(int texture)
@@ -143,9 +137,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Debug_GetLastNumberOfVisibleLightSources", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Debug_GetLastNumberOfVisibleLightSources();
-            return _retval;
+            return this.ocx.Debug_GetLastNumberOfVisibleLightSources();
         }
 
         public virtual int Debug_GetLastNumberOfCulledLightSources()
@@ -154,9 +146,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Debug_GetLastNumberOfCulledLightSources", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Debug_GetLastNumberOfCulledLightSources();
-            return _retval;
+            return this.ocx.Debug_GetLastNumberOfCulledLightSources();
         }
 
         public virtual int Debug_GetLastNumberOfVisibleInstances()
@@ -165,9 +155,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Debug_GetLastNumberOfVisibleInstances", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Debug_GetLastNumberOfVisibleInstances();
-            return _retval;
+            return this.ocx.Debug_GetLastNumberOfVisibleInstances();
         }
 
         public virtual int Debug_GetLastNumberOfCulledInstances()
@@ -176,9 +164,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Debug_GetLastNumberOfCulledInstances", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Debug_GetLastNumberOfCulledInstances();
-            return _retval;
+            return this.ocx.Debug_GetLastNumberOfCulledInstances();
         }
 
         public virtual float Debug_GetPartAllocatedOfDepthAtlas()
@@ -187,9 +173,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Debug_GetPartAllocatedOfDepthAtlas", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = default(float);
-            _retval = ((float)(this.ocx.Debug_GetPartAllocatedOfDepthAtlas()));
-            return _retval;
+            return this.ocx.Debug_GetPartAllocatedOfDepthAtlas();
         }
 
         public virtual int Debug_WasDepthAtlasAllocationDenied()
@@ -198,9 +182,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Debug_WasDepthAtlasAllocationDenied", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Debug_WasDepthAtlasAllocationDenied();
-            return _retval;
+            return this.ocx.Debug_WasDepthAtlasAllocationDenied();
         }
 
         public virtual int Message_GetCount()
@@ -209,9 +191,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Message_GetCount", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Message_GetCount();
-            return _retval;
+            return this.ocx.Message_GetCount();
         }
 
         public virtual void Message_GetContent_OutSB()
@@ -247,9 +227,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Enviroment_GetFarClipPlane", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = default(float);
-            _retval = ((float)(this.ocx.Enviroment_GetFarClipPlane()));
-            return _retval;
+            return this.ocx.Enviroment_GetFarClipPlane();
         }
 
         public virtual void Enviroment_SetFarClipPlane(float newValue)
@@ -267,9 +245,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Enviroment_GetNearClipPlane", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = default(float);
-            _retval = ((float)(this.ocx.Enviroment_GetNearClipPlane()));
-            return _retval;
+            return this.ocx.Enviroment_GetNearClipPlane();
         }
 
         public virtual void Enviroment_SetNearClipPlane(float newValue)
@@ -287,9 +263,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Enviroment_GetMaxFogIntensity", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = default(float);
-            _retval = ((float)(this.ocx.Enviroment_GetMaxFogIntensity()));
-            return _retval;
+            return this.ocx.Enviroment_GetMaxFogIntensity();
         }
 
         public virtual void Enviroment_SetMaxFogIntensity(float newValue)
@@ -307,9 +281,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Enviroment_GetMediumHighDetailLimit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = default(float);
-            _retval = ((float)(this.ocx.Enviroment_GetMediumHighDetailLimit()));
-            return _retval;
+            return this.ocx.Enviroment_GetMediumHighDetailLimit();
         }
 
         public virtual void Enviroment_SetMediumHighDetailLimit(float newValue)
@@ -327,9 +299,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Enviroment_GetLowMediumDetailLimit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = default(float);
-            _retval = ((float)(this.ocx.Enviroment_GetLowMediumDetailLimit()));
-            return _retval;
+            return this.ocx.Enviroment_GetLowMediumDetailLimit();
         }
 
         public virtual void Enviroment_SetLowMediumDetailLimit(float newValue)
@@ -347,9 +317,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Camera_GetDebugViewVisibility", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Camera_GetDebugViewVisibility(camera, debugViewIndex);
-            return _retval;
+            return this.ocx.Camera_GetDebugViewVisibility(camera, debugViewIndex);
         }
 
         public virtual void Camera_SetDebugViewVisibility(int camera, int debugViewIndex, int visible)
@@ -376,9 +344,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Shader_LoadAsMaterial_InSB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Shader_LoadAsMaterial_InSB();
-            return _retval;
+            return this.ocx.Shader_LoadAsMaterial_InSB();
         }
 
         public virtual int Shader_LoadAsPostEffect_InSB()
@@ -387,9 +353,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Shader_LoadAsPostEffect_InSB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Shader_LoadAsPostEffect_InSB();
-            return _retval;
+            return this.ocx.Shader_LoadAsPostEffect_InSB();
         }
 
         public virtual void Shader_GetFilename_OutSB(int shader)
@@ -434,9 +398,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Shader_GetGlobalTime", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = default(float);
-            _retval = ((float)(this.ocx.Shader_GetGlobalTime()));
-            return _retval;
+            return this.ocx.Shader_GetGlobalTime();
         }
 
         public virtual int Shader_LoadAsDrawShader_InSB()
@@ -445,9 +407,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Shader_LoadAsDrawShader_InSB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Shader_LoadAsDrawShader_InSB();
-            return _retval;
+            return this.ocx.Shader_LoadAsDrawShader_InSB();
         }
 
         public virtual int DrawSurface_GetFinalOutput()
@@ -456,9 +416,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawSurface_GetFinalOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.DrawSurface_GetFinalOutput();
-            return _retval;
+            return this.ocx.DrawSurface_GetFinalOutput();
         }
 
         public virtual int DrawSurface_CreateFixed(int newWidth, int newHeight, int numberOfDepthBuffers, int useExtraColorBuffer)
@@ -467,9 +425,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawSurface_CreateFixed", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.DrawSurface_CreateFixed(newWidth, newHeight, numberOfDepthBuffers, useExtraColorBuffer);
-            return _retval;
+            return this.ocx.DrawSurface_CreateFixed(newWidth, newHeight, numberOfDepthBuffers, useExtraColorBuffer);
         }
 
         public virtual int DrawSurface_CreateAutoSized(float widthMultiplier, float heightMultiplier, int widthAdder, int heightAdder, int numberOfDepthBuffers, int useExtraColorBuffer)
@@ -478,9 +434,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawSurface_CreateAutoSized", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.DrawSurface_CreateAutoSized(widthMultiplier, heightMultiplier, widthAdder, heightAdder, numberOfDepthBuffers, useExtraColorBuffer);
-            return _retval;
+            return this.ocx.DrawSurface_CreateAutoSized(widthMultiplier, heightMultiplier, widthAdder, heightAdder, numberOfDepthBuffers, useExtraColorBuffer);
         }
 
         public virtual void DrawSurface_Delete(int drawSurface)
@@ -498,9 +452,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawSurface_GetWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.DrawSurface_GetWidth(drawSurface);
-            return _retval;
+            return this.ocx.DrawSurface_GetWidth(drawSurface);
         }
 
         public virtual int DrawSurface_GetHeight(int drawSurface)
@@ -509,9 +461,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawSurface_GetHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.DrawSurface_GetHeight(drawSurface);
-            return _retval;
+            return this.ocx.DrawSurface_GetHeight(drawSurface);
         }
 
         public virtual int DrawSurface_IsAutoSized(int drawSurface)
@@ -520,9 +470,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawSurface_IsAutoSized", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.DrawSurface_IsAutoSized(drawSurface);
-            return _retval;
+            return this.ocx.DrawSurface_IsAutoSized(drawSurface);
         }
 
         public virtual int DrawSurface_GetNumberOfDepthBuffers(int drawSurface)
@@ -531,9 +479,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawSurface_GetNumberOfDepthBuffers", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.DrawSurface_GetNumberOfDepthBuffers(drawSurface);
-            return _retval;
+            return this.ocx.DrawSurface_GetNumberOfDepthBuffers(drawSurface);
         }
 
         public virtual int DrawSurface_HasExtraColorBuffer(int drawSurface)
@@ -542,9 +488,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawSurface_HasExtraColorBuffer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.DrawSurface_HasExtraColorBuffer(drawSurface);
-            return _retval;
+            return this.ocx.DrawSurface_HasExtraColorBuffer(drawSurface);
         }
 
         public virtual void DrawSurface_GetPixelColor_OutV4(int drawSurface, int x, int y)
@@ -562,9 +506,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawSurface_SaveToFile_InSB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.DrawSurface_SaveToFile_InSB(drawSurface);
-            return _retval;
+            return this.ocx.DrawSurface_SaveToFile_InSB(drawSurface);
         }
 
         public virtual void DrawSurface_FillWithColor(int drawSurface, float red, float green, float blue, float alpha)
@@ -600,9 +542,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Texture_Load_InSB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Texture_Load_InSB();
-            return _retval;
+            return this.ocx.Texture_Load_InSB();
         }
 
         public virtual int Texture_GetWidth(int texture)
@@ -611,9 +551,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Texture_GetWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Texture_GetWidth(texture);
-            return _retval;
+            return this.ocx.Texture_GetWidth(texture);
         }
 
         public virtual int Texture_GetHeight(int texture)
@@ -622,9 +560,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Texture_GetHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Texture_GetHeight(texture);
-            return _retval;
+            return this.ocx.Texture_GetHeight(texture);
         }
 
         public virtual float Instance_GetDetailLevel_Float(int instance)
@@ -633,9 +569,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Instance_GetDetailLevel_Float", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            float _retval = default(float);
-            _retval = ((float)(this.ocx.Instance_GetDetailLevel_Float(instance)));
-            return _retval;
+            return this.ocx.Instance_GetDetailLevel_Float(instance);
         }
 
         public virtual void Camera_RenderScene(int inputCamera, int outputSurface, int shaderChannel)
@@ -653,9 +587,7 @@ namespace AxQuareVik
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Camera_Create", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int _retval = default(int);
-            _retval = this.ocx.Camera_Create();
-            return _retval;
+            return this.ocx.Camera_Create();
         }
 
         public virtual void Camera_SetHorizontalFOV_InRadians(int camera, float fOV)

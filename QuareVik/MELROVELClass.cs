@@ -5,7 +5,7 @@ namespace QuareVik
 	using System;
 	
 
-	[ClassInterface((short) 0), TypeLibType((short) 34), Guid("5E59055B-2F49-489B-BA8F-F3C50E51782D"), ComSourceInterfaces("QuareVik._DDFPGEEvents\0\0"), ComImport()]
+	[ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl), Guid("5E59055B-2F49-489B-BA8F-F3C50E51782D"), ComSourceInterfaces("QuareVik._DDFPGEEvents\0\0"), ComImport()]
 	public class MELROVELClass : _DDFPGE, QuareVik.MELROVEL, QuareVik._DDFPGEEvents_Event
 	{
 		[DispId(1000), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), PreserveSig()]

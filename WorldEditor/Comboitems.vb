@@ -16,12 +16,12 @@ Public Class NamedIndex
 End Class
 
 Module LayoutManager
-    Private Head9 As Integer
-    Private Head10 As Integer
+    Private SplitAtOneThird As Integer
+    Private SplitAtTwoThirds As Integer
     Private LastHeight As Integer
     Private LastWidth As Integer
-    Private Head11 As Integer
-    Private Head12 As Integer
+    Private HorizontalSplitY As Integer
+    Private VerticalSplitX As Integer
 
     ''' <summary>
     ''' Takes edges, not width and height.
@@ -54,51 +54,51 @@ Module LayoutManager
     Friend Sub VerticalSplit_Three(ByVal Parent As Rect, ByRef LeftSide As Rect, ByRef Center As Rect, ByRef RightSide As Rect, ByVal HalfSplitSize As Integer)
         ' Split points sit at one and two thirds. Left 0, Right 300, HalfSplitSize 2 gives 0-98,
         ' 102-198 and 202-300. Each gap is twice HalfSplitSize.
-        Head9 = CInt(Parent.Left * 0.6666666666666667 + Parent.Right * 0.3333333333333333)
-        Head10 = CInt(Parent.Left * 0.33333333333333337 + Parent.Right * 0.6666666666666666)
+        SplitAtOneThird = CInt(Parent.Left * 0.6666666666666667 + Parent.Right * 0.3333333333333333)
+        SplitAtTwoThirds = CInt(Parent.Left * 0.33333333333333337 + Parent.Right * 0.6666666666666666)
 
         LeftSide.Top = Parent.Top
         LeftSide.Bottom = Parent.Bottom
         LeftSide.Left = Parent.Left
-        LeftSide.Right = Head9 - HalfSplitSize
+        LeftSide.Right = SplitAtOneThird - HalfSplitSize
 
         Center.Top = Parent.Top
         Center.Bottom = Parent.Bottom
-        Center.Left = Head9 + HalfSplitSize
-        Center.Right = Head10 - HalfSplitSize
+        Center.Left = SplitAtOneThird + HalfSplitSize
+        Center.Right = SplitAtTwoThirds - HalfSplitSize
 
         RightSide.Top = Parent.Top
         RightSide.Bottom = Parent.Bottom
-        RightSide.Left = Head10 + HalfSplitSize
+        RightSide.Left = SplitAtTwoThirds + HalfSplitSize
         RightSide.Right = Parent.Right
     End Sub
 
     Friend Sub VerticalSplit(ByVal Parent As Rect, ByRef LeftSide As Rect, ByRef RightSide As Rect, ByVal Ratio As Single, ByVal Adder As Integer, ByVal HalfSplitSize As Integer)
         ' Ratio runs from Left (0) to Right (1), and Adder shifts the split by pixels. Left 0,
         ' Right 200, Ratio 0.25, Adder 10 splits at 60.
-        Head12 = CInt(Parent.Left * (1.0! - Ratio) + Parent.Right * Ratio + Adder)
+        VerticalSplitX = CInt(Parent.Left * (1.0! - Ratio) + Parent.Right * Ratio + Adder)
 
         LeftSide.Top = Parent.Top
         LeftSide.Bottom = Parent.Bottom
         LeftSide.Left = Parent.Left
-        LeftSide.Right = Head12 - HalfSplitSize
+        LeftSide.Right = VerticalSplitX - HalfSplitSize
 
         RightSide.Top = Parent.Top
         RightSide.Bottom = Parent.Bottom
-        RightSide.Left = Head12 + HalfSplitSize
+        RightSide.Left = VerticalSplitX + HalfSplitSize
         RightSide.Right = Parent.Right
     End Sub
 
     Friend Sub HorizontalSplit(ByVal Parent As Rect, ByRef TopSide As Rect, ByRef BottomSide As Rect, ByVal Ratio As Single, ByVal Adder As Integer, ByVal HalfSplitSize As Integer)
         ' Same as VerticalSplit, along Top and Bottom.
-        Head11 = CInt(Parent.Top * (1.0! - Ratio) + Parent.Bottom * Ratio + Adder)
+        HorizontalSplitY = CInt(Parent.Top * (1.0! - Ratio) + Parent.Bottom * Ratio + Adder)
 
         TopSide.Top = Parent.Top
-        TopSide.Bottom = Head11 - HalfSplitSize
+        TopSide.Bottom = HorizontalSplitY - HalfSplitSize
         TopSide.Left = Parent.Left
         TopSide.Right = Parent.Right
 
-        BottomSide.Top = Head11 + HalfSplitSize
+        BottomSide.Top = HorizontalSplitY + HalfSplitSize
         BottomSide.Bottom = Parent.Bottom
         BottomSide.Left = Parent.Left
         BottomSide.Right = Parent.Right

@@ -1,7 +1,7 @@
-''' <summary>
-''' Index of the button under the mouse, or -1 when the pointer is over no button.
-''' </summary>
 Class Comp_Toolbar : Inherits Comp_Abstract
+    ''' <summary>
+    ''' Index of the button under the mouse, or -1 when the pointer is over no button.
+    ''' </summary>
     Friend HoverIndex As Integer
     Friend PressIndex As Integer
     Friend ToolIndex As Integer

@@ -330,27 +330,27 @@ Module ComponentManager
                 EngineShell.RE()
 
                 ' Each axis is one key minus its opposite, so holding both keys cancels to zero.
-                Dim DirHorizontal As Single = Math.KeyDown_ZeroToOne(39) - Math.KeyDown_ZeroToOne(37)
-                Dim DirVertical As Single = Math.KeyDown_ZeroToOne(38) + Math.KeyDown_ZeroToOne(87) - (Math.KeyDown_ZeroToOne(40) + Math.KeyDown_ZeroToOne(83))
-                Dim DirSide As Single = Math.KeyDown_ZeroToOne(68) - Math.KeyDown_ZeroToOne(65)
-                Dim DirUpDown As Single = Math.KeyDown_ZeroToOne(69) - Math.KeyDown_ZeroToOne(81)
+                Dim DirHorizontal As Single = Math.KeyDown_ZeroToOne(Keys.Right) - Math.KeyDown_ZeroToOne(Keys.Left)
+                Dim DirVertical As Single = Math.KeyDown_ZeroToOne(Keys.Up) + Math.KeyDown_ZeroToOne(Keys.W) - (Math.KeyDown_ZeroToOne(Keys.Down) + Math.KeyDown_ZeroToOne(Keys.S))
+                Dim DirSide As Single = Math.KeyDown_ZeroToOne(Keys.D) - Math.KeyDown_ZeroToOne(Keys.A)
+                Dim DirUpDown As Single = Math.KeyDown_ZeroToOne(Keys.E) - Math.KeyDown_ZeroToOne(Keys.Q)
 
                 If DirHorizontal <> 0 Or DirVertical <> 0 Or DirSide <> 0 Or DirUpDown <> 0 Then
                     NeedToRedraw = True
                     CursorNeedUpdate = True
                 End If
 
-                Dim FC As Single
-                ' FC is the step per tick: 0.5 with key 160 or 161 held, otherwise 0.05.
-                If Math.KeyDown_Truth(160) Or Math.KeyDown_Truth(161) Then FC = 0.5 Else FC = 0.05
+                Dim FlySpeed As Single
+                ' FlySpeed is the step per tick: 0.5 with either Shift key held, otherwise 0.05.
+                If Math.KeyDown_Truth(Keys.LShiftKey) Or Math.KeyDown_Truth(Keys.RShiftKey) Then FlySpeed = 0.5 Else FlySpeed = 0.05
 
-                ' Holding key 162 or 163 blocks all flying, because ToolDown uses the same keys
+                ' Holding either Ctrl key blocks all flying, because ToolDown uses the same keys
                 ' for additive selection. The redraw flag has already been set by this point.
-                If Math.KeyDown_Truth(162) Or Math.KeyDown_Truth(163) Then Exit Select
+                If Math.KeyDown_Truth(Keys.LControlKey) Or Math.KeyDown_Truth(Keys.RControlKey) Then Exit Select
                 PerspectiveCamera.Longitude += DirHorizontal * 0.02
-                PerspectiveCamera.Pos = Math.AddVector3(PerspectiveCamera.Pos, Math.MulVector3(Math.Vector4ToVector3(CameraM.ZAxis), DirVertical * FC))
-                PerspectiveCamera.Pos = Math.AddVector3(PerspectiveCamera.Pos, Math.MulVector3(Math.Vector4ToVector3(CameraM.XAxis), DirSide * FC))
-                PerspectiveCamera.Pos = Math.AddVector3(PerspectiveCamera.Pos, Math.MulVector3(Math.Vector4ToVector3(CameraM.YAxis), DirUpDown * FC))
+                PerspectiveCamera.Pos = Math.AddVector3(PerspectiveCamera.Pos, Math.MulVector3(Math.Vector4ToVector3(CameraM.ZAxis), DirVertical * FlySpeed))
+                PerspectiveCamera.Pos = Math.AddVector3(PerspectiveCamera.Pos, Math.MulVector3(Math.Vector4ToVector3(CameraM.XAxis), DirSide * FlySpeed))
+                PerspectiveCamera.Pos = Math.AddVector3(PerspectiveCamera.Pos, Math.MulVector3(Math.Vector4ToVector3(CameraM.YAxis), DirUpDown * FlySpeed))
 
         End Select
     End Sub
@@ -390,10 +390,10 @@ Module ComponentManager
                     Select Case Tool
                         Case ToolAction.SelectionCursor
                             ' With no modifier, clicking empty space clears the whole selection.
-                            ' Keys 162/163 add to the selection, and Alt removes the hovered item.
-                            Dim KeyDepressed As Boolean = Math.KeyDown_Truth(162) Or Math.KeyDown_Truth(163)
-                            Dim AltDepressed As Boolean = Math.KeyDown_Truth(18)
-                            If Not KeyDepressed And Not AltDepressed Then GlobalData.World.SetSelection(False)
+                            ' Ctrl adds to the selection, and Alt removes the hovered item.
+                            Dim CtrlDepressed As Boolean = Math.KeyDown_Truth(Keys.LControlKey) Or Math.KeyDown_Truth(Keys.RControlKey)
+                            Dim AltDepressed As Boolean = Math.KeyDown_Truth(Keys.Menu)
+                            If Not CtrlDepressed And Not AltDepressed Then GlobalData.World.SetSelection(False)
 
                             If HoverItem > -1 And HoverItem < GlobalData.World.Items.Count Then
                                 If AltDepressed Then GlobalData.World.Items(HoverItem).SetSelected(False) Else GlobalData.World.Items(HoverItem).SetSelected(True)

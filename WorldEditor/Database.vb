@@ -447,7 +447,7 @@ Load_Failed:
                     B = Asc(Mid(TheText, I, 1))
                     ' No zero byte may appear inside the text, or the reader would stop there
                     ' early.
-                    If B = 0 Then
+                    If B = Terminator Then
                         B = Asc("?")
                     End If
                     FilePut(1, B)
@@ -461,7 +461,7 @@ Load_Failed:
                 Dim C As Integer
                 For I = 1 To Len(TheText)
                     C = AscW(Mid(TheText, I, 1))
-                    If C = 0 Then
+                    If C = Terminator Then
                         C = Asc("?")
                     End If
                     FilePut(1, C)

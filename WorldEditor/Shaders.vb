@@ -112,11 +112,11 @@ Module Shaders
         End If
     End Sub
     Friend Sub DrawRectWithinBound_Wide(ByVal OutputDrawSurface As Integer, ByRef Location As Rect, ByRef Bound As Rect, ByRef UV As RectUV, ByRef Color As Vector4, ByVal Texture As Integer, ByVal Filter As Integer, ByVal Texture_Width As Integer, ByVal UnstretchedColumns As Integer)
-        ' LocL is the left end, LocR the stretched middle and LocM the right end.
-        Dim LocL, LocR, LocM As Rect
+        ' LocL is the left end, LocM the stretched middle and LocR the right end.
+        Dim LocL, LocM, LocR As Rect
         LocL = MakeRect(Location.Left, Location.Top, Location.Left + UnstretchedColumns, Location.Bottom)
-        LocR = MakeRect(Location.Left + UnstretchedColumns, Location.Top, Location.Right - UnstretchedColumns, Location.Bottom)
-        LocM = MakeRect(Location.Right - UnstretchedColumns, Location.Top, Location.Right, Location.Bottom)
+        LocM = MakeRect(Location.Left + UnstretchedColumns, Location.Top, Location.Right - UnstretchedColumns, Location.Bottom)
+        LocR = MakeRect(Location.Right - UnstretchedColumns, Location.Top, Location.Right, Location.Bottom)
         Dim UV1, UV3 As Single
         ' The / operator yields floating point, so 8 columns of a 64-wide texture give 0.125, and
         ' U 0..1 splits at 0.125 and 0.875.
@@ -131,9 +131,9 @@ Module Shaders
             UVT = MakeRectUV(UV.MinU, UV1, UV.MinV, UV.MaxV)
             DrawRectWithinBound(OutputDrawSurface, LocL, Bound, UVT, Color, Texture, Filter)
             UVT = MakeRectUV(UV1, UV3, UV.MinV, UV.MaxV)
-            DrawRectWithinBound(OutputDrawSurface, LocR, Bound, UVT, Color, Texture, Filter)
-            UVT = MakeRectUV(UV3, UV.MaxU, UV.MinV, UV.MaxV)
             DrawRectWithinBound(OutputDrawSurface, LocM, Bound, UVT, Color, Texture, Filter)
+            UVT = MakeRectUV(UV3, UV.MaxU, UV.MinV, UV.MaxV)
+            DrawRectWithinBound(OutputDrawSurface, LocR, Bound, UVT, Color, Texture, Filter)
         End If
     End Sub
     ''' <summary>

@@ -11,8 +11,7 @@ Module StringFunctions
         Dim ResultMinus As Boolean
         Dim ResultDecPos As Boolean 'Determine in which way we should fill the resultant number when reading new numbers
         Dim DivideFactor As Double = 1
-        Dim tempD As Double
-        Dim tempDInt As Double
+        Dim Digit As Double
         Dim I As Integer
 
         StringToDouble = 0
@@ -25,13 +24,12 @@ Module StringFunctions
             If CurrentChar = "-"c Or CurrentChar = "~"c Then
                 ResultMinus = Not ResultMinus
             ElseIf CurrentChar >= "0"c And CurrentChar <= "9"c Then
-                tempD = AscW(CurrentChar) - 48
+                Digit = AscW(CurrentChar) - 48
                 If ResultDecPos Then
                     DivideFactor *= 10
-                    tempDInt = DivideFactor
-                    StringToDouble += tempD / tempDInt
+                    StringToDouble += Digit / DivideFactor
                 Else
-                    StringToDouble = StringToDouble * 10 + tempD
+                    StringToDouble = StringToDouble * 10 + Digit
                 End If
             ElseIf CurrentChar = ","c Or CurrentChar = "."c Then
                 ResultDecPos = True

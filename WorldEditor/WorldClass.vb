@@ -737,13 +737,13 @@ Friend Class WorldClass
 
             End If
 
-            Dim ItemInIndex As Integer
+            Dim TriangleIndex As Integer
 
-            For ItemInIndex = 0 To Models(ModelIndex).GeometryBuffer.Count - 1
+            For TriangleIndex = 0 To Models(ModelIndex).GeometryBuffer.Count - 1
 
                 If LineTriangleIntersection(ContactOutput, _
                                             LocalLine, _
-                                            Models(ModelIndex).GeometryBuffer(ItemInIndex)) Then
+                                            Models(ModelIndex).GeometryBuffer(TriangleIndex)) Then
                     ' Shortening the local line to each hit means a later triangle only counts
                     ' when it is nearer the start. The last reported hit is therefore the nearest.
                     LocalLine.EndPoint = ContactOutput.HitPoint

@@ -280,8 +280,6 @@ Friend Class frmMain
     End Sub
 
     Private Sub UpdateLayout()
-        Dim Screen As Rect
-        Screen = MakeRect(0, 0, DGE.Width, DGE.Height)
         Toolbar.Location = MakeRect(0, 0, DGE.Width, CInt(Toolbar_Height))
         Dim View As Rect
         ' The views start below the toolbar strip. The toolbar always spans the full width.
@@ -435,9 +433,9 @@ Friend Class frmMain
     Private Sub SetDirection(ByVal Degrees As Double)
         If World IsNot Nothing Then
             Dim Radians As Double
-            ' 0.0174532924 is pi / 180 as a Single. For example, 90 degrees gives about 1.5708
-            ' radians, so XAxis becomes (0, 0, -1) and ZAxis becomes (1, 0, 0).
-            Radians = Degrees * 0.0174532924!
+            ' For example, 90 degrees gives about 1.5708 radians, so XAxis becomes (0, 0, -1) and
+            ' ZAxis becomes (1, 0, 0).
+            Radians = Degrees * RadiansPerDegree
             Dim I As Integer
             For I = 0 To World.Items.Count - 1
                 If World.Items(I).GetSelected Then

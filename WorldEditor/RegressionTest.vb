@@ -11,6 +11,6 @@ Module RegressionTest
         Debug.Print(vbTab & "DoubleToString(120.000, 12) = " & DoubleToString(120.0, 12))
         Debug.Print(vbTab & "StringToInteger(""-12345"") = " & CStr(StringToInteger("-12345")))
         Debug.Print(vbTab & "StringToInteger(""-123.45"") = " & CStr(StringToInteger("-123.45")))
-        Debug.Print(vbTab & "IntegerToString(-12345) = " & CStr(IntegerToString(-12345)))
+        Debug.Print(vbTab & "IntegerToString(-12345) = " & IntegerToString(-12345))
     End Sub
 End Module

@@ -69,7 +69,7 @@ Module StringFunctions
     Friend Function DoubleToString(ByVal D As Double, ByVal Decimals As Integer) As String
         ' Tiny negatives that round to zero give "-0".
         If D < 0 Then
-            DoubleToString = "-" & CStr(DoubleToString(System.Math.Abs(D), Decimals))
+            DoubleToString = "-" & DoubleToString(System.Math.Abs(D), Decimals)
             Exit Function
         End If
         Dim tmpD As Double

@@ -241,7 +241,7 @@ Friend Class WorldClass
     ''' <summary>
     ''' Matches the file name without regard to letter case; returns -1 when no model has it.
     ''' </summary>
-    Friend Function GetModelIndexByName(ByVal FileName As String)
+    Friend Function GetModelIndexByName(ByVal FileName As String) As Integer
         Dim Index As Integer
         Dim NewFileName As String
 

@@ -1,8 +1,5 @@
 namespace AxQuareVik
 {
-    using System.Windows.Forms;
-    
-    
     public partial class AxMELROVEL : System.Windows.Forms.AxHost
     {
         public virtual int Sound_Buffer_GetLastPlayedIndex(int soundBuffer)
